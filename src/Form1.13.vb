@@ -18,7 +18,7 @@ Partial Public Class Form1
     ''' read and checked, so a rejected file leaves the form as it was.
     ''' </summary>
     Private Sub LoadFileSelections(Path As String)
-        If File.Exists(Path) = True Then
+        If IO.File.Exists(Path) = True Then
             Dim i As Integer
             Dim Line As String = ""
             Dim Stats As String()

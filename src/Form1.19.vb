@@ -369,7 +369,7 @@ Partial Public Class Form1
                 Dim ZIPFilePathFilename As String = LabelZIPFilePath.Text & LabelZIPFileFilename.Text
 
                 Try
-                    If File.Exists(ZIPFilePathFilename) = False Then
+                    If IO.File.Exists(ZIPFilePathFilename) = False Then
                         Using archive As ZipArchive = ZipFile.Open(ZIPFilePathFilename, ZipArchiveMode.Create)
                             For i = 0 To RowsCount - 1
                                 archive.CreateEntryFromFile(DataGridViewROMsList.Rows(i).Cells(2).Value & DataGridViewROMsList.Rows(i).Cells(0).Value, DataGridViewROMsList.Rows(i).Cells(0).Value)

@@ -243,7 +243,7 @@ Partial Public Class Form1
             ' swallowed and startup continues.
             Try
                 LoadSettings()
-                If File.Exists(SettingsFileFullPath) = False Then
+                If IO.File.Exists(SettingsFileFullPath) = False Then
                     LoadDefaultSettings()
                 End If
             Catch ex As Exception

@@ -24,7 +24,7 @@ Partial Public Class Form1
         ' Clearing FileName stops the previous selection from being suggested as the default name.
         SaveFileDialog1.FileName = ""
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            If File.Exists(SaveFileDialog1.FileName) = True Then
+            If IO.File.Exists(SaveFileDialog1.FileName) = True Then
                 ' An existing file is overwritten without asking when the overwrite-confirmation
                 ' menu option is unchecked.
                 If MenuAskBeforeOverwritingFileSelectionsFiles.Checked = True Then
@@ -33,7 +33,7 @@ Partial Public Class Form1
                     ElseIf Language = "English" Then
                         MyMsgBox("The unified file (" & GetFileName(SaveFileDialog1.FileName) & ") already exists. Do you want to replace it?", "Question", "YesNo", "")
                     Else
-                        MyMsgBox(Replace(GetCustomLanguageValue("UnifiedFileExists"), "<6666>", GetFileName(SaveFileDialog1.FileName)), "Question", "YesNo", "")
+                        MyMsgBox(Strings.Replace(GetCustomLanguageValue("UnifiedFileExists"), "<6666>", GetFileName(SaveFileDialog1.FileName)), "Question", "YesNo", "")
                     End If
                     ' MyMsgBox leaves the user's answer in MsgBoxReply. Any answer other than Yes
                     ' leaves the file untouched.
@@ -378,11 +378,11 @@ Partial Public Class Form1
                     End If
                 Else
                     If CDbl(splits(1)) = 1 Then
-                        RecentFileSelectionsItems(i).ToolTipText = Replace(GetCustomLanguageValue("RefreshRecentFileSelections1"), "<6666>", GetFileName(splits(2)))
+                        RecentFileSelectionsItems(i).ToolTipText = Strings.Replace(GetCustomLanguageValue("RefreshRecentFileSelections1"), "<6666>", GetFileName(splits(2)))
                     Else
                         ' In the custom language, <7777> is replaced by the open count and <6666>
                         ' by the file name.
-                        RecentFileSelectionsItems(i).ToolTipText = Replace(Replace(GetCustomLanguageValue("RefreshRecentFileSelections2"), "<7777>", splits(1)), "<6666>", GetFileName(splits(2)))
+                        RecentFileSelectionsItems(i).ToolTipText = Strings.Replace(Strings.Replace(GetCustomLanguageValue("RefreshRecentFileSelections2"), "<7777>", splits(1)), "<6666>", GetFileName(splits(2)))
                     End If
                 End If
                 RecentFileSelectionsItems(i).Visible = True
@@ -407,7 +407,7 @@ Partial Public Class Form1
                 ' DeleteSubKey works relative to CurrentUser, so the hive prefix is stripped from
                 ' the stored path. If it throws, for example on a slot that does not exist, the
                 ' remaining slots are skipped.
-                Registry.CurrentUser.DeleteSubKey(Replace(RegistryPathRecentFileSelections & "\" & i, "HKEY_CURRENT_USER\", ""))
+                Registry.CurrentUser.DeleteSubKey(Strings.Replace(RegistryPathRecentFileSelections & "\" & i, "HKEY_CURRENT_USER\", ""))
             Next
         Catch ex As Exception
         End Try
