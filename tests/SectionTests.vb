@@ -1,0 +1,58 @@
+Imports Tile_mixer
+
+<Collection("Tile mixer")>
+Public Class SectionTests
+
+    <Fact>
+    Public Sub ProtectingTheROMsListDisablesItsButtonsAndReleasingGivesThemBack()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Ui(Sub(f) Drop(f, "DataGridViewROMsList_DragDrop", Rom(Folder, "a.bin", 1), Rom(Folder, "b.bin", 2)))
+        Ui(Sub(f) f.CheckBoxProtectROMsList.Checked = True)
+        Assert.Equal({False, False, False, False, False, False}, Ui(Function(f) {f.ButtonSelectROMFiles.Enabled, f.ButtonClearROMsList.Enabled, f.ButtonROMsListUndo.Enabled, f.ButtonROMsListExplorer.Enabled, f.ButtonROMsListMoveRowsUp.Enabled, f.CheckBoxROMsListGrid.Enabled}))
+        Ui(Sub(f) f.CheckBoxProtectROMsList.Checked = False)
+        Assert.Equal({True, True, True, True, True, True}, Ui(Function(f) {f.ButtonSelectROMFiles.Enabled, f.ButtonClearROMsList.Enabled, f.ButtonROMsListUndo.Enabled, f.ButtonROMsListExplorer.Enabled, f.ButtonROMsListMoveRowsUp.Enabled, f.CheckBoxROMsListGrid.Enabled}))
+    End Sub
+
+    <Fact>
+    Public Sub LockingTheUnifiedROMAndZIPDisablesTheirButtonsAndUnlockingGivesThemBack()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Ui(Sub(f)
+               Drop(f, "LabelUnifiedROMFilename_DragDrop", Rom(Folder, "ab.bin", 1, 2))
+               Drop(f, "LabelZIPFileFilename_DragDrop", IO.Path.Combine(Folder, "roms.zip"))
+               f.CheckBoxUnifiedROMLock.Checked = True
+               f.CheckBoxZIPFileLock.Checked = True
+           End Sub)
+        Assert.Equal({False, False, False, False}, Ui(Function(f) {f.ButtonUnifiedROMSelect.Enabled, f.ButtonUnifiedROMClear.Enabled, f.ButtonUnifiedROMUndo.Enabled, f.ButtonUnifiedROMExplorer.Enabled}))
+        Assert.Equal({False, False, False, False}, Ui(Function(f) {f.ButtonZIPFileSelect.Enabled, f.ButtonZIPFileClear.Enabled, f.ButtonZIPFileUndo.Enabled, f.ButtonZIPFileCMD.Enabled}))
+        Ui(Sub(f)
+               f.CheckBoxUnifiedROMLock.Checked = False
+               f.CheckBoxZIPFileLock.Checked = False
+           End Sub)
+        Assert.Equal({True, True, True, True}, Ui(Function(f) {f.ButtonUnifiedROMSelect.Enabled, f.ButtonUnifiedROMClear.Enabled, f.ButtonUnifiedROMUndo.Enabled, f.ButtonUnifiedROMExplorer.Enabled}))
+        Assert.Equal({True, True, True, True}, Ui(Function(f) {f.ButtonZIPFileSelect.Enabled, f.ButtonZIPFileClear.Enabled, f.ButtonZIPFileUndo.Enabled, f.ButtonZIPFileCMD.Enabled}))
+    End Sub
+
+    <Fact>
+    Public Sub ClearFileSelectionsEmptiesEachSectionAndUndoBringsItBack()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Dim A As String = Rom(Folder, "a.bin", 1)
+        Ui(Sub(f)
+               Drop(f, "DataGridViewROMsList_DragDrop", A)
+               Drop(f, "LabelUnifiedROMFilename_DragDrop", A)
+               Drop(f, "LabelZIPFileFilename_DragDrop", IO.Path.Combine(Folder, "roms.zip"))
+               f.MenuClearFileSelections.PerformClick()
+           End Sub)
+        Assert.Equal({"", "", ""}, Ui(Function(f) {"" & f.DataGridViewROMsList.Rows(0).Cells(0).Value, f.LabelUnifiedROMFilename.Text, f.LabelZIPFileFilename.Text}))
+        Assert.Equal({False, False, False}, Ui(Function(f) {f.ButtonClearROMsList.Enabled, f.ButtonUnifiedROMClear.Enabled, f.ButtonZIPFileClear.Enabled}))
+        Ui(Sub(f)
+               f.ButtonROMsListUndo.PerformClick()
+               f.ButtonUnifiedROMUndo.PerformClick()
+               f.ButtonZIPFileUndo.PerformClick()
+           End Sub)
+        Assert.Equal({"a.bin", "a.bin", "roms.zip"}, Ui(Function(f) {"" & f.DataGridViewROMsList.Rows(0).Cells(0).Value, f.LabelUnifiedROMFilename.Text, f.LabelZIPFileFilename.Text}))
+    End Sub
+
+End Class

@@ -1,0 +1,155 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Tile_mixer
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Every test class joins this collection, so the program is closed once they have all run.
+''' </summary>
+<CollectionDefinition("Tile mixer")>
+Public Class TileMixerCollection
+    Implements ICollectionFixture(Of TileMixerCollection), IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui(Sub(f) f.Close())
+    End Sub
+End Class
+
+''' <summary>
+''' Starts the program once, as MyApplication starts it, on a UI thread of its own. The tests reach
+''' its main form, the My.Forms default instance, through Invoke, and its handlers as the form wires
+''' them.
+''' </summary>
+Public Module TileMixerApp
+    Private MainForm As Form1
+
+    Private ReadOnly Work As New Concurrent.ConcurrentQueue(Of Action)
+    Private Pump As Windows.Forms.Timer
+
+    Public Function Started() As Form1
+        SyncLock GetType(TileMixerApp)
+            If MainForm Is Nothing Then
+                ' A clean start: no settings file and no registry entries from an earlier run.
+                IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "Settings.ini"))
+                Try
+                    Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Tile mixer")
+                Catch ex As ArgumentException
+                End Try
+                ' The tests' work runs on the UI thread from a timer that its message loop drives,
+                ' modal loops included.
+                Dim UiThread As New Thread(Sub()
+                                               Pump = New Windows.Forms.Timer With {.Interval = 20}
+                                               AddHandler Pump.Tick, AddressOf RunWork
+                                               Pump.Start()
+                                               Call New Tile_mixer.My.MyApplication().Run(New String() {})
+                                           End Sub)
+                UiThread.IsBackground = True
+                UiThread.SetApartmentState(ApartmentState.STA)
+                UiThread.Start()
+                Dim Asked As ManualResetEventSlim = Queue(Sub(f) MainForm = Tile_mixer.My.MyProject.Forms.Form1)
+                If Not Asked.Wait(120000) Then Throw New TimeoutException()
+            End If
+            Return MainForm
+        End SyncLock
+    End Function
+
+    Private Sub RunWork(sender As Object, e As EventArgs)
+        Dim Item As Action = Nothing
+        Do While Work.TryDequeue(Item)
+            Item()
+        Loop
+    End Sub
+
+    Private Function Queue(Action As Action(Of Form1), Optional Failure As Exception() = Nothing) As ManualResetEventSlim
+        Dim Done As New ManualResetEventSlim()
+        Work.Enqueue(Sub()
+                         Try
+                             Action(MainForm)
+                         Catch ex As Exception
+                             If Failure IsNot Nothing Then Failure(0) = ex
+                         End Try
+                         Done.Set()
+                     End Sub)
+        Return Done
+    End Function
+
+    Public Sub Ui(Action As Action(Of Form1))
+        Started()
+        Dim Failure(0) As Exception
+        If Not Queue(Action, Failure).Wait(60000) Then Throw New TimeoutException()
+        If Failure(0) IsNot Nothing Then Throw New Reflection.TargetInvocationException(Failure(0))
+    End Sub
+
+    Public Function Ui(Of T)(Getter As Func(Of Form1, T)) As T
+        Dim Result As T
+        Ui(Sub(f) Result = Getter(f))
+        Return Result
+    End Function
+
+    ''' <summary>Calls one of Form1's own private members; on the UI thread only.</summary>
+    Public Function Calls(Form As Form1, Name As String, ParamArray Arguments() As Object) As Object
+        Return GetType(Form1).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, Arguments)
+    End Function
+
+    ''' <summary>Drops files on a control through its DragDrop handler; on the UI thread only.</summary>
+    Public Sub Drop(Form As Form1, Handler As String, ParamArray Paths() As String)
+        Dim Data As New DataObject(DataFormats.FileDrop, Paths)
+        Calls(Form, Handler, Form, New DragEventArgs(Data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
+    End Sub
+
+    Public Sub WaitFor(Condition As Func(Of Form1, Boolean))
+        Dim Limit As Date = Now.AddSeconds(30)
+        Do Until Ui(Condition)
+            If Now > Limit Then Throw New TimeoutException()
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Starts an action that asks through MyMsgBox and answers the question with the named button.
+    ''' </summary>
+    Public Sub Answer(Action As Action(Of Form1), Reply As String)
+        Started()
+        Dim Asking As ManualResetEventSlim = Queue(Action)
+        WaitFor(Function(f) Tile_mixer.My.MyProject.Forms.FormMsgBox.Visible)
+        Ui(Sub(f) CType(Tile_mixer.My.MyProject.Forms.FormMsgBox.Controls.Find("Button" & Reply, True)(0), Button).PerformClick())
+        If Not Asking.Wait(60000) Then Throw New TimeoutException()
+    End Sub
+
+    ''' <summary>
+    ''' Empties every section, unlocks it and selects English, so each test starts alike.
+    ''' </summary>
+    Public Sub Reset()
+        Ui(Sub(f)
+               f.RadioButtonEnglish.Checked = True
+               f.CheckBoxProtectROMsList.Checked = False
+               f.CheckBoxUnifiedROMLock.Checked = False
+               f.CheckBoxZIPFileLock.Checked = False
+               f.CheckBoxExternalCommandLock.Checked = False
+               If f.ButtonClearROMsList.Enabled Then f.ButtonClearROMsList.PerformClick()
+               If f.ButtonUnifiedROMClear.Enabled Then f.ButtonUnifiedROMClear.PerformClick()
+               If f.ButtonZIPFileClear.Enabled Then f.ButtonZIPFileClear.PerformClick()
+               f.TextBoxExternalCommand.Text = ""
+               f.TextBoxConsole.Text = ""
+           End Sub)
+    End Sub
+
+    ''' <summary>A new empty folder for one test's files.</summary>
+    Public Function NewFolder() As String
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tile-mixer-tests", Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Folder)
+        Return Folder
+    End Function
+
+    ''' <summary>Writes a ROM file and returns its full path.</summary>
+    Public Function Rom(Folder As String, Name As String, ParamArray Bytes() As Byte) As String
+        Dim FullPath As String = IO.Path.Combine(Folder, Name)
+        IO.File.WriteAllBytes(FullPath, Bytes)
+        Return FullPath
+    End Function
+
+    Public Function Console() As String
+        Return Ui(Function(f) f.TextBoxConsole.Text)
+    End Function
+End Module
