@@ -338,8 +338,8 @@ Partial Public Class Form1
         'Set flags accordingly
         ZIPFileNewAction()
 
-        'Disable visible buttons based on visibility or enabled property of invisible ones in Group Box: "ΕΝΙΑΙΟ ROM"
-        DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+        'Disable visible buttons based on visibility or enabled property of invisible ones in Group Box: "ΑΡΧΕΙΟ ZIP"
+        DisabledButtonsTextGroupBoxZIPFile()
         DisabledButtonsInForm()
 
     End Sub

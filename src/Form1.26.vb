@@ -259,4 +259,144 @@ Partial Public Class Form1
         RefreshlZIPFileSize()
     End Sub
 
+    Private Sub ButtonROMsListBackColor_Click(sender As Object, e As EventArgs) Handles ButtonROMsListBackColor.Click
+        ' Rows and the empty grid area take the same colour, as the settings and selections files
+        ' apply it.
+        Dim Color As Color = GetNextColor(DataGridViewROMsList.RowsDefaultCellStyle.BackColor)
+        DataGridViewROMsList.RowsDefaultCellStyle.BackColor = Color
+        DataGridViewROMsList.BackgroundColor = Color
+    End Sub
+
+    Private Sub ButtonROMsListBackColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonROMsListBackColor.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            Dim Color As Color = GetPreviousColor(DataGridViewROMsList.RowsDefaultCellStyle.BackColor)
+            DataGridViewROMsList.RowsDefaultCellStyle.BackColor = Color
+            DataGridViewROMsList.BackgroundColor = Color
+        End If
+    End Sub
+
+    Private Sub ButtonROMsListFontColor_Click(sender As Object, e As EventArgs) Handles ButtonROMsListFontColor.Click
+        If DataGridViewROMsList.ForeColor <> Color.White Then
+            DataGridViewROMsList.ForeColor = Color.White
+        Else
+            DataGridViewROMsList.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub ButtonROMsListFontColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonROMsListFontColor.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            ButtonROMsListFontColor_Click(Nothing, Nothing)
+        End If
+    End Sub
+
+    Private Sub CheckBoxROMsListGrid_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxROMsListGrid.CheckedChanged
+        If CheckBoxROMsListGrid.Checked = True Then
+            DataGridViewROMsList.CellBorderStyle = DataGridViewCellBorderStyle.Single
+        Else
+            DataGridViewROMsList.CellBorderStyle = DataGridViewCellBorderStyle.None
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The filename, size and path labels of a section always share their colours, as the settings
+    ''' and selections files apply them.
+    ''' </summary>
+    Private Sub SetUnifiedROMBackColor(Color As Color)
+        LabelUnifiedROMFilename.BackColor = Color
+        LabelUnifiedROMSizeBytes.BackColor = Color
+        LabelUnifiedROMPath.BackColor = Color
+    End Sub
+
+    Private Sub ButtonUnifiedROMBackColor_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMBackColor.Click
+        SetUnifiedROMBackColor(GetNextColor(LabelUnifiedROMFilename.BackColor))
+    End Sub
+
+    Private Sub ButtonUnifiedROMBackColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonUnifiedROMBackColor.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then SetUnifiedROMBackColor(GetPreviousColor(LabelUnifiedROMFilename.BackColor))
+    End Sub
+
+    Private Sub ButtonUnifiedROMFontColor_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMFontColor.Click
+        Dim Color As Color = Drawing.Color.White
+        If LabelUnifiedROMFilename.ForeColor = Drawing.Color.White Then Color = Drawing.Color.Black
+        LabelUnifiedROMFilename.ForeColor = Color
+        LabelUnifiedROMSizeBytes.ForeColor = Color
+        LabelUnifiedROMPath.ForeColor = Color
+    End Sub
+
+    Private Sub ButtonUnifiedROMFontColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonUnifiedROMFontColor.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then ButtonUnifiedROMFontColor_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub SetZIPFileBackColor(Color As Color)
+        LabelZIPFileFilename.BackColor = Color
+        LabelZIPFileSizeBytes.BackColor = Color
+        LabelZIPFilePath.BackColor = Color
+    End Sub
+
+    Private Sub ButtonZIPFileBackColor_Click(sender As Object, e As EventArgs) Handles ButtonZIPFileBackColor.Click
+        SetZIPFileBackColor(GetNextColor(LabelZIPFileFilename.BackColor))
+    End Sub
+
+    Private Sub ButtonZIPFileBackColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileBackColor.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then SetZIPFileBackColor(GetPreviousColor(LabelZIPFileFilename.BackColor))
+    End Sub
+
+    Private Sub ButtonZIPFileFontColor_Click(sender As Object, e As EventArgs) Handles ButtonZIPFileFontColor.Click
+        Dim Color As Color = Drawing.Color.White
+        If LabelZIPFileFilename.ForeColor = Drawing.Color.White Then Color = Drawing.Color.Black
+        LabelZIPFileFilename.ForeColor = Color
+        LabelZIPFileSizeBytes.ForeColor = Color
+        LabelZIPFilePath.ForeColor = Color
+    End Sub
+
+    Private Sub ButtonZIPFileFontColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileFontColor.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then ButtonZIPFileFontColor_Click(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Explorer opens the folder in a section's path label, and CMD opens a command prompt there,
+    ''' as they do for the ROM files list and the external command.
+    ''' </summary>
+    Private Sub OpenExplorer(Path As String)
+        Try
+            Process.Start("explorer", Path)
+        Catch ex As Exception
+            'do nothing.
+        End Try
+    End Sub
+
+    Private Sub OpenCMD(Path As String)
+        Try
+            Dim ActualPath As String = IO.Directory.GetCurrentDirectory()
+            IO.Directory.SetCurrentDirectory(Path)
+            Process.Start("cmd")
+            IO.Directory.SetCurrentDirectory(ActualPath)
+        Catch ex As Exception
+            'do nothing.
+        End Try
+    End Sub
+
+    Private Sub ButtonUnifiedROMExplorer_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMExplorer.Click
+        OpenExplorer(ExtractPath(LabelUnifiedROMPath.Text))
+    End Sub
+
+    Private Sub ButtonUnifiedROMCMD_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMCMD.Click
+        OpenCMD(LabelUnifiedROMPath.Text)
+    End Sub
+
+    Private Sub ButtonZIPFileExplorer_Click(sender As Object, e As EventArgs) Handles ButtonZIPFileExplorer.Click
+        OpenExplorer(ExtractPath(LabelZIPFilePath.Text))
+    End Sub
+
+    Private Sub ButtonZIPFileCMD_Click(sender As Object, e As EventArgs) Handles ButtonZIPFileCMD.Click
+        OpenCMD(LabelZIPFilePath.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Long names and paths are fitted into their labels, as the information bar's text is.
+    ''' </summary>
+    Private Sub SelectionLabels_TextChanged(sender As Object, e As EventArgs) Handles LabelUnifiedROMFilename.TextChanged, LabelUnifiedROMPath.TextChanged, LabelZIPFileFilename.TextChanged, LabelZIPFilePath.TextChanged
+        ΑdjustFontSize(sender)
+    End Sub
+
 End Class
