@@ -612,7 +612,9 @@ Partial Public Class Form1
             Dim i As Integer
             For i = 0 To Paths.Count - 1
                 Try
-                    Process.Start("explorer", Paths(i))
+                    ' The folder goes without its closing separator, which a command line can read as
+                    ' an escape.
+                    Process.Start("explorer", ExtractPath(Paths(i)))
                 Catch ex As Exception
                     'do nothing.
                 End Try

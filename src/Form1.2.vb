@@ -51,7 +51,7 @@ Partial Public Class Form1
     ''' it.
     ''' </summary>
     Friend Delimiter As String = "*"
-    Friend Delimiter2 As String = "/"
+    Friend Delimiter2 As String = "|"
     ''' <summary>
     ''' Each undo array starts with a single slot at index 0. That slot is filled with the initial
     ''' state in Form1_Load.

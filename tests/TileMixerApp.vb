@@ -36,6 +36,8 @@ Public Module TileMixerApp
                     Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Tile mixer")
                 Catch ex As ArgumentException
                 End Try
+                ' The Windows hosts the program starts by name are the stand-ins in stubs/.
+                Environment.SetEnvironmentVariable("PATH", Stubs() & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
                 ' The tests' work runs on the UI thread from a timer that its message loop drives,
                 ' modal loops included.
                 Dim UiThread As New Thread(Sub()
@@ -149,6 +151,37 @@ Public Module TileMixerApp
         Return FullPath
     End Function
 
+    Public Function Stubs() As String
+        Return IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(TileMixerApp).Assembly.Location), "..", "..", "..", "..", "stubs"))
+    End Function
+
+    ''' <summary>
+    ''' Puts a program of the given name first on PATH that runs the stand-in of that name and
+    ''' keeps what it prints; returns the file that receives it.
+    ''' </summary>
+    Public Function Recorded(Name As String) As String
+        Dim Folder As String = NewFolder()
+        Dim Log As String = IO.Path.Combine(Folder, Name & ".log")
+        Dim Script As String = IO.Path.Combine(Folder, Name)
+        IO.File.WriteAllText(Script, "#!/bin/sh" & vbLf & """" & IO.Path.Combine(Stubs(), Name) & """ ""$@"" >> """ & Log & """" & vbLf)
+        Executable(Script)
+        Environment.SetEnvironmentVariable("PATH", Folder & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Return Log
+    End Function
+
+    Public Sub Executable(Script As String)
+        Process.Start("chmod", "+x """ & Script & """").WaitForExit()
+    End Sub
+
+    Public Function WaitForFile(FilePath As String) As String
+        Dim Limit As Date = Now.AddSeconds(30)
+        Do Until IO.File.Exists(FilePath) AndAlso New IO.FileInfo(FilePath).Length > 0
+            If Now > Limit Then Throw New TimeoutException(FilePath)
+            Thread.Sleep(50)
+        Loop
+        Thread.Sleep(200)
+        Return IO.File.ReadAllText(FilePath)
+    End Function
     Public Function Console() As String
         Return Ui(Function(f) f.TextBoxConsole.Text)
     End Function
