@@ -601,6 +601,9 @@ Partial Public Class Form1
                 Else
                     NextActionFlag = False
                 End If
+                ' Once no step is running, a single action, a chain or a stopped step leaves no
+                ' ActionFlag behind for the disabled-button texts.
+                If BackgroundWorker1.IsBusy = False Then ActionFlag = 0
         End Select
     End Sub
 
@@ -648,6 +651,7 @@ Partial Public Class Form1
         ActionFlag = 1
         DisabledButtonBecauseOfActionGreek = DisabledButtonBecauseOfJoiningGreek
         DisabledButtonBecauseOfActionEnglish = DisabledButtonBecauseOfJoiningEnglish
+        DisabledButtonBecauseOfActionCustomLanguage = DisabledButtonBecauseOfJoiningCustomLanguage
         ' Buttons are disabled before the worker starts, so no other action can be started while
         ' this one runs.
         DisableButtons()
@@ -658,6 +662,7 @@ Partial Public Class Form1
         ActionFlag = 2
         DisabledButtonBecauseOfActionGreek = DisabledButtonBecauseOfSeparatingGreek
         DisabledButtonBecauseOfActionEnglish = DisabledButtonBecauseOfSeparatingEnglish
+        DisabledButtonBecauseOfActionCustomLanguage = DisabledButtonBecauseOfSeparatingCustomLanguage
         DisableButtons()
         If BackgroundWorker1.IsBusy <> True Then BackgroundWorker1.RunWorkerAsync()
     End Sub

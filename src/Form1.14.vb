@@ -127,6 +127,7 @@ Partial Public Class Form1
         ActionFlag = 3
         DisabledButtonBecauseOfActionGreek = DisabledButtonBecauseOfZippingGreek
         DisabledButtonBecauseOfActionEnglish = DisabledButtonBecauseOfZippingEnglish
+        DisabledButtonBecauseOfActionCustomLanguage = DisabledButtonBecauseOfZippingCustomLanguage
         DisableButtons()
 
         ' RunWorkerAsync throws if the worker is already running, so while it is busy no second
@@ -336,7 +337,7 @@ Partial Public Class Form1
                 DataGridViewROMsList.Rows.Add(ROMsList.Count - DataGridViewROMsList.Rows.Count)
             Else
                 For i = 1 To DataGridViewROMsList.Rows.Count - ROMsList.Count
-                    DataGridViewROMsList.Rows(DataGridViewROMsList.Rows.Count - 1).Dispose()
+                    DataGridViewROMsList.Rows.RemoveAt(DataGridViewROMsList.Rows.Count - 1)
                 Next
             End If
         End If

@@ -407,6 +407,20 @@ Partial Public Class Form1
         DisabledButtonUnifiedROMSelectCustomLanguage = GetCustomLanguageValue("DisabledButtonUnifiedROMSelectCustomLanguage")
         DisabledButtonZIPFileSelectCustomLanguage = GetCustomLanguageValue("DisabledButtonZIPFileSelectCustomLanguage")
         DisabledButtonExternalCommandSelectPathCustomLanguage = GetCustomLanguageValue("DisabledButtonExternalCommandSelectPathCustomLanguage")
+        ' As in Greek and English, each lock and colour control of a section gives its Select text.
+        DisabledCheckBoxProtectROMsListCustomLanguage = DisabledButtonSelectROMFilesCustomLanguage
+        DisabledButtonROMsListBackColorCustomLanguage = DisabledButtonSelectROMFilesCustomLanguage
+        DisabledButtonROMsListFontColorCustomLanguage = DisabledButtonSelectROMFilesCustomLanguage
+        DisabledCheckBoxROMsListGridCustomLanguage = DisabledButtonSelectROMFilesCustomLanguage
+        DisabledCheckBoxUnifiedROMLockCustomLanguage = DisabledButtonUnifiedROMSelectCustomLanguage
+        DisabledButtonUnifiedROMBackColorCustomLanguage = DisabledButtonUnifiedROMSelectCustomLanguage
+        DisabledButtonUnifiedROMFontColorCustomLanguage = DisabledButtonUnifiedROMSelectCustomLanguage
+        DisabledCheckBoxZIPFileLockCustomLanguage = DisabledButtonZIPFileSelectCustomLanguage
+        DisabledButtonZIPFileBackColorCustomLanguage = DisabledButtonZIPFileSelectCustomLanguage
+        DisabledButtonZIPFileFontColorCustomLanguage = DisabledButtonZIPFileSelectCustomLanguage
+        DisabledCheckBoxExternalCommandLockCustomLanguage = DisabledButtonExternalCommandSelectPathCustomLanguage
+        DisabledButtonExternalCommandBackColorCustomLanguage = DisabledButtonExternalCommandSelectPathCustomLanguage
+        DisabledButtonExternalCommandFontColorCustomLanguage = DisabledButtonExternalCommandSelectPathCustomLanguage
 
         '*****************************************************************************************************
         'Refresh the tips and tricks even thought they aren't used yet:

@@ -94,4 +94,19 @@ Public Class ActionTests
         Assert.Equal(CStr(New IO.FileInfo(Zip).Length), Ui(Function(f) f.LabelZIPFileSizeBytes.Text))
     End Sub
 
+    <Fact>
+    Public Sub AfterASingleJoinTheDisabledButtonTextsNoLongerSayJoining()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Ui(Sub(f)
+               Drop(f, "DataGridViewROMsList_DragDrop", Rom(Folder, "a.bin", 1), Rom(Folder, "b.bin", 2))
+               Drop(f, "LabelUnifiedROMFilename_DragDrop", IO.Path.Combine(Folder, "ab.bin"))
+               f.ButtonJoinROMFiles.PerformClick()
+           End Sub)
+        WaitFor(Function(f) f.TextBoxConsole.Text.Contains("Unified ROM file created.") And Not f.Timer2.Enabled)
+        Assert.Equal("The button is disabled because the ROM files list is already empty.", Ui(Function(f)
+                                                                                                              f.ButtonClearROMsList.PerformClick()
+                                                                                                              Return CStr(Calls(f, "DisabledButtonClearROMsListText"))
+                                                                                                          End Function))
+    End Sub
 End Class

@@ -55,4 +55,17 @@ Public Class SectionTests
         Assert.Equal({"a.bin", "a.bin", "roms.zip"}, Ui(Function(f) {"" & f.DataGridViewROMsList.Rows(0).Cells(0).Value, f.LabelUnifiedROMFilename.Text, f.LabelZIPFileFilename.Text}))
     End Sub
 
+    <Fact>
+    Public Sub UndoToFewerThanMoreThanFourROMsRemovesTheSurplusRows()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Dim Five() As String = Enumerable.Range(1, 5).Select(Function(i) Rom(Folder, i & ".bin", CByte(i))).ToArray()
+        Dim Rows = Ui(Function(f)
+                          Drop(f, "DataGridViewROMsList_DragDrop", Five)
+                          Drop(f, "DataGridViewROMsList_DragDrop", Rom(Folder, "6.bin", 6))
+                          f.ButtonROMsListUndo.PerformClick()
+                          Return {CInt(Calls(f, "CountFilesInDataGridViewROMsList")), f.DataGridViewROMsList.Rows.Count}
+                      End Function)
+        Assert.Equal({5, 5}, Rows)
+    End Sub
 End Class

@@ -59,7 +59,16 @@ Public Module TileMixerApp
     Private Sub RunWork(sender As Object, e As EventArgs)
         Dim Item As Action = Nothing
         Do While Work.TryDequeue(Item)
-            Item()
+            ' Each item runs from a timer of its own, so that while it waits in a modal loop the
+            ' pump still hands on the next one.
+            Dim Once As New Windows.Forms.Timer With {.Interval = 1}
+            Dim ToRun As Action = Item
+            AddHandler Once.Tick, Sub()
+                                      Once.Stop()
+                                      Once.Dispose()
+                                      ToRun()
+                                  End Sub
+            Once.Start()
         Loop
     End Sub
 
