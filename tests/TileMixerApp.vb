@@ -129,15 +129,11 @@ Public Module TileMixerApp
     End Sub
 
     ''' <summary>
-    ''' Empties every section, unlocks it and selects English, so each test starts alike.
+    ''' Loads the default settings and empties every section, so each test starts alike.
     ''' </summary>
     Public Sub Reset()
         Ui(Sub(f)
-               f.RadioButtonEnglish.Checked = True
-               f.CheckBoxProtectROMsList.Checked = False
-               f.CheckBoxUnifiedROMLock.Checked = False
-               f.CheckBoxZIPFileLock.Checked = False
-               f.CheckBoxExternalCommandLock.Checked = False
+               f.ButtonLoadDefaultSettings.PerformClick()
                If f.ButtonClearROMsList.Enabled Then f.ButtonClearROMsList.PerformClick()
                If f.ButtonUnifiedROMClear.Enabled Then f.ButtonUnifiedROMClear.PerformClick()
                If f.ButtonZIPFileClear.Enabled Then f.ButtonZIPFileClear.PerformClick()
