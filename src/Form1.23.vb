@@ -577,17 +577,7 @@ Partial Public Class Form1
             Next
 
             'Optional variables for custom language names in English and Greek are read from the registry
-            Try
-                ' A missing field yields an empty name, not an exception.
-                CustomLanguageEnglish = GetCustomLanguageValue("LanguageInEnglish")
-            Catch ex As Exception
-
-            End Try
-            Try
-                CustomLanguageGreek = CustomLanguageFromEnglishToGreek(GetCustomLanguageValue("LanguageInGreek"))
-            Catch ex As Exception
-
-            End Try
+            FixLanguageNames()
 
             'Try to add custom image for custom language radio button and menu icon
             RadioButtonCustomLanguage.Image = Nothing

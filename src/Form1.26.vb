@@ -43,11 +43,12 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Reads the English and Greek names of the current custom language, as LoadCustomLanguage
-    ''' does. With no custom language both come back empty.
+    ''' Reads the English and Greek names of the current custom language from the registry. With
+    ''' no custom language both come back empty.
     ''' </summary>
     Private Sub FixLanguageNames()
         Try
+            ' A missing field yields an empty name, not an exception.
             CustomLanguageEnglish = GetCustomLanguageValue("LanguageInEnglish")
         Catch ex As Exception
 
