@@ -68,4 +68,13 @@ Public Class JobTests
         Assert.Equal("The button is disabled because the ROM files list is already empty.", Text)
     End Sub
 
+    <Fact>
+    Public Sub AboutWindowSpeaksTheMainFormsLanguage()
+        Reset()
+        Dim Caption As String = Nothing
+        Ui(Sub(f) f.RadioButtonGreek.Checked = True)
+        Answer(Sub(f) f.ButtonAbout.PerformClick(), "Exit", Function() Tile_mixer.My.MyProject.Forms.FormAbout, Sub(About) Caption = About.Controls.Find("GroupBoxLanguage", True)(0).Text)
+        Assert.Equal("Γλώσσα", Caption)
+    End Sub
+
 End Class

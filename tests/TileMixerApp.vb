@@ -118,13 +118,18 @@ Public Module TileMixerApp
     End Sub
 
     ''' <summary>
-    ''' Starts an action that asks through MyMsgBox and answers the question with the named button.
+    ''' Starts an action that opens a modal window, MyMsgBox's unless another is named, and closes
+    ''' it with the named button; Seen reads the window before that.
     ''' </summary>
-    Public Sub Answer(Action As Action(Of Form1), Reply As String)
+    Public Sub Answer(Action As Action(Of Form1), Reply As String, Optional Dialog As Func(Of Form) = Nothing, Optional Seen As Action(Of Form) = Nothing)
         Started()
+        If Dialog Is Nothing Then Dialog = Function() Tile_mixer.My.MyProject.Forms.FormMsgBox
         Dim Asking As ManualResetEventSlim = Queue(Action)
-        WaitFor(Function(f) Tile_mixer.My.MyProject.Forms.FormMsgBox.Visible)
-        Ui(Sub(f) CType(Tile_mixer.My.MyProject.Forms.FormMsgBox.Controls.Find("Button" & Reply, True)(0), Button).PerformClick())
+        WaitFor(Function(f) Dialog().Visible)
+        Ui(Sub(f)
+               If Seen IsNot Nothing Then Seen(Dialog())
+               CType(Dialog().Controls.Find("Button" & Reply, True)(0), Button).PerformClick()
+           End Sub)
         If Not Asking.Wait(60000) Then Throw New TimeoutException()
     End Sub
 
