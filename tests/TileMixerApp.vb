@@ -13,6 +13,7 @@ Public Class TileMixerCollection
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ui(Sub(f) f.Close())
+        Clean()
     End Sub
 End Class
 
@@ -23,6 +24,7 @@ End Class
 ''' </summary>
 Public Module TileMixerApp
     Private MainForm As Form1
+    Private ReadOnly TestsFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tile-mixer-tests")
 
     Private ReadOnly Work As New Concurrent.ConcurrentQueue(Of Action)
     Private Pump As Windows.Forms.Timer
@@ -30,12 +32,7 @@ Public Module TileMixerApp
     Public Function Started() As Form1
         SyncLock GetType(TileMixerApp)
             If MainForm Is Nothing Then
-                ' A clean start: no settings file and no registry entries from an earlier run.
-                IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "Settings.ini"))
-                Try
-                    Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Tile mixer")
-                Catch ex As ArgumentException
-                End Try
+                Clean()
                 ' The Windows hosts the program starts by name are the stand-ins in stubs/.
                 Environment.SetEnvironmentVariable("PATH", Stubs() & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
                 ' The tests' work runs on the UI thread from a timer that its message loop drives,
@@ -55,6 +52,16 @@ Public Module TileMixerApp
             Return MainForm
         End SyncLock
     End Function
+
+    ''' <summary>
+    ''' Removes what a run leaves behind: the settings file, the program's registry entries and the
+    ''' tests' files.
+    ''' </summary>
+    Public Sub Clean()
+        IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "Settings.ini"))
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Tile mixer", False)
+        If IO.Directory.Exists(TestsFolder) Then IO.Directory.Delete(TestsFolder, True)
+    End Sub
 
     Private Sub RunWork(sender As Object, e As EventArgs)
         Dim Item As Action = Nothing
@@ -149,7 +156,7 @@ Public Module TileMixerApp
 
     ''' <summary>A new empty folder for one test's files.</summary>
     Public Function NewFolder() As String
-        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tile-mixer-tests", Guid.NewGuid().ToString("N"))
+        Dim Folder As String = IO.Path.Combine(TestsFolder, Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Folder)
         Return Folder
     End Function
