@@ -300,54 +300,49 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The filename, size and path labels of a section always share their colours, as the settings
-    ''' and selections files apply them.
+    ''' and selections files apply them. The font goes to white from any other colour, then
+    ''' alternates between white and black.
     ''' </summary>
-    Private Sub SetUnifiedROMBackColor(Color As Color)
-        LabelUnifiedROMFilename.BackColor = Color
-        LabelUnifiedROMSizeBytes.BackColor = Color
-        LabelUnifiedROMPath.BackColor = Color
+    Private Sub SetLabelsBackColor(Color As Color, ParamArray Labels() As Label)
+        For Each Label As Label In Labels
+            Label.BackColor = Color
+        Next
+    End Sub
+
+    Private Sub ToggleLabelsFontColor(ParamArray Labels() As Label)
+        Dim Color As Color = Drawing.Color.White
+        If Labels(0).ForeColor = Drawing.Color.White Then Color = Drawing.Color.Black
+        For Each Label As Label In Labels
+            Label.ForeColor = Color
+        Next
     End Sub
 
     Private Sub ButtonUnifiedROMBackColor_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMBackColor.Click
-        SetUnifiedROMBackColor(GetNextColor(LabelUnifiedROMFilename.BackColor))
+        SetLabelsBackColor(GetNextColor(LabelUnifiedROMFilename.BackColor), LabelUnifiedROMFilename, LabelUnifiedROMSizeBytes, LabelUnifiedROMPath)
     End Sub
 
     Private Sub ButtonUnifiedROMBackColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonUnifiedROMBackColor.MouseDown
-        If e.Button = Windows.Forms.MouseButtons.Right Then SetUnifiedROMBackColor(GetPreviousColor(LabelUnifiedROMFilename.BackColor))
+        If e.Button = Windows.Forms.MouseButtons.Right Then SetLabelsBackColor(GetPreviousColor(LabelUnifiedROMFilename.BackColor), LabelUnifiedROMFilename, LabelUnifiedROMSizeBytes, LabelUnifiedROMPath)
     End Sub
 
     Private Sub ButtonUnifiedROMFontColor_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMFontColor.Click
-        Dim Color As Color = Drawing.Color.White
-        If LabelUnifiedROMFilename.ForeColor = Drawing.Color.White Then Color = Drawing.Color.Black
-        LabelUnifiedROMFilename.ForeColor = Color
-        LabelUnifiedROMSizeBytes.ForeColor = Color
-        LabelUnifiedROMPath.ForeColor = Color
+        ToggleLabelsFontColor(LabelUnifiedROMFilename, LabelUnifiedROMSizeBytes, LabelUnifiedROMPath)
     End Sub
 
     Private Sub ButtonUnifiedROMFontColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonUnifiedROMFontColor.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then ButtonUnifiedROMFontColor_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub SetZIPFileBackColor(Color As Color)
-        LabelZIPFileFilename.BackColor = Color
-        LabelZIPFileSizeBytes.BackColor = Color
-        LabelZIPFilePath.BackColor = Color
-    End Sub
-
     Private Sub ButtonZIPFileBackColor_Click(sender As Object, e As EventArgs) Handles ButtonZIPFileBackColor.Click
-        SetZIPFileBackColor(GetNextColor(LabelZIPFileFilename.BackColor))
+        SetLabelsBackColor(GetNextColor(LabelZIPFileFilename.BackColor), LabelZIPFileFilename, LabelZIPFileSizeBytes, LabelZIPFilePath)
     End Sub
 
     Private Sub ButtonZIPFileBackColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileBackColor.MouseDown
-        If e.Button = Windows.Forms.MouseButtons.Right Then SetZIPFileBackColor(GetPreviousColor(LabelZIPFileFilename.BackColor))
+        If e.Button = Windows.Forms.MouseButtons.Right Then SetLabelsBackColor(GetPreviousColor(LabelZIPFileFilename.BackColor), LabelZIPFileFilename, LabelZIPFileSizeBytes, LabelZIPFilePath)
     End Sub
 
     Private Sub ButtonZIPFileFontColor_Click(sender As Object, e As EventArgs) Handles ButtonZIPFileFontColor.Click
-        Dim Color As Color = Drawing.Color.White
-        If LabelZIPFileFilename.ForeColor = Drawing.Color.White Then Color = Drawing.Color.Black
-        LabelZIPFileFilename.ForeColor = Color
-        LabelZIPFileSizeBytes.ForeColor = Color
-        LabelZIPFilePath.ForeColor = Color
+        ToggleLabelsFontColor(LabelZIPFileFilename, LabelZIPFileSizeBytes, LabelZIPFilePath)
     End Sub
 
     Private Sub ButtonZIPFileFontColor_MouseDown(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileFontColor.MouseDown
