@@ -421,6 +421,7 @@ Partial Public Class Form1
             EnableDisableExternalCommandExplorerCMDButtons()
             ButtonExternalCommandBackColor.Enabled = True
             ButtonExternalCommandFontColor.Enabled = True
+            EnableDisableExternalCommandUndoRedoButtons()
         End If
         DisabledButtonsTextGroupBoxExternalCommand()
     End Sub
@@ -574,22 +575,20 @@ Partial Public Class Form1
                 Timer2.Stop()
                 If NextActionFlag = True Then
                     If ActionFlag = 2 Then
-                        ' With Button12 visible the chain ends after the ZIP step, so the flag is
-                        ' cleared before starting it; with only Button123 visible it stays set so
-                        ' the external command can follow.
-                        If Button12.Visible = True Then NextActionFlag = False
-                        If Button12.Visible = True Or Button123.Visible = True Then
+                        ' Chain 12 ends after the ZIP step, so the flag is cleared before starting
+                        ' it; for chain 123 it stays set so the external command can follow.
+                        If NextActionChain = 12 Then NextActionFlag = False
+                        If NextActionChain = 12 Or NextActionChain = 123 Then
                             ButtonAddROMInZIPFile_Click(Nothing, Nothing)
                         Else
                             ActionFlag = 0
                         End If
                     Else
                         NextActionFlag = False
-                        ' Once a ZIP step has finished, the external command runs only when
-                        ' Button23 or Button123 is visible; otherwise the chain ends with
-                        ' ActionFlag reset to 0.
+                        ' Once a ZIP step has finished, the external command runs only for chain
+                        ' 23 or 123; otherwise the chain ends with ActionFlag reset to 0.
                         If ActionFlag = 3 Then
-                            If Button23.Visible = True Or Button123.Visible = True Then
+                            If NextActionChain = 23 Or NextActionChain = 123 Then
                                 ButtonRunExternalCommand_Click(Nothing, Nothing)
                             Else
                                 ActionFlag = 0

@@ -29,6 +29,8 @@ Partial Public Class Form1
     Friend RecentFileSelectionsList(20) As String
     Friend ActionFlag As Int32 = 0
     Friend NextActionFlag As Boolean = False
+    ' The chain that Button12, Button23 or Button123 started: 12, 23 or 123.
+    Friend NextActionChain As Int32 = 0
     ''' <summary>
     ''' This is read once, when the form object is created, before InitializeComponent runs.
     ''' </summary>

@@ -226,11 +226,11 @@ Partial Public Class Form1
             Else
 
                 ' With a vertical scroll bar, column 2 is narrowed one pixel at a time until the
-                ' horizontal bar disappears. It stops once the width falls below 10, so the loop
-                ' always ends.
+                ' horizontal bar disappears. It stops at a width of 10, tested before each step so
+                ' that the nested calls from ColumnWidthChanged stop too.
                 Do While DataGridViewROMsList.Controls.OfType(Of HScrollBar).First.Visible
+                    If DataGridViewROMsList.Columns.Item(2).Width <= 10 Then Exit Do
                     DataGridViewROMsList.Columns(2).Width -= 1
-                    If DataGridViewROMsList.Columns.Item(2).Width < 10 Then Exit Do
                 Loop
 
             End If

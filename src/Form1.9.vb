@@ -251,6 +251,7 @@ Partial Public Class Form1
 		' The flag is set before the first step so that each step can clear it on failure. This
 		' chain starts with separation.
 		NextActionFlag = True
+		NextActionChain = 12
 		ButtonSeparateROMFiles_Click(Nothing, Nothing)
 	End Sub
 
@@ -264,6 +265,7 @@ Partial Public Class Form1
 		End If
 		' This chain starts with the ZIP step rather than separation.
 		NextActionFlag = True
+		NextActionChain = 23
 		ButtonAddROMInZIPFile_Click(Nothing, Nothing)
 	End Sub
 
@@ -276,6 +278,7 @@ Partial Public Class Form1
 			AppendToConsole(GetCustomLanguageValue("Button123Click"), "White", False)
 		End If
 		NextActionFlag = True
+		NextActionChain = 123
 		ButtonSeparateROMFiles_Click(Nothing, Nothing)
 	End Sub
 

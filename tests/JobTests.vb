@@ -23,6 +23,40 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub ActionMenuSeparatesAndAddsTheROMsInTheZIPWithTheButtonsApart()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Ui(Sub(f)
+               Drop(f, "DataGridViewROMsList_DragDrop", Rom(Folder, "a.bin", 0, 0), Rom(Folder, "b.bin", 0, 0))
+               Drop(f, "LabelUnifiedROMFilename_DragDrop", Rom(Folder, "ab.bin", 1, 5, 2, 6))
+               Drop(f, "LabelZIPFileFilename_DragDrop", IO.Path.Combine(Folder, "roms.zip"))
+           End Sub)
+        Answer(Sub(f) f.MenuAction12.PerformClick(), "Yes")
+        WaitFor(Function(f) f.TextBoxConsole.Text.Contains("ZIP file created.") And Not f.Timer2.Enabled)
+        Assert.Equal(New Byte() {5, 6}, IO.File.ReadAllBytes(IO.Path.Combine(Folder, "b.bin")))
+        Using Archive As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(IO.Path.Combine(Folder, "roms.zip"))
+            Assert.Equal(New Byte() {5, 6}, New BinaryReader(Archive.GetEntry("b.bin").Open()).ReadBytes(2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ActionMenuAddsTheROMsInTheZIPAndThenRunsTheExternalCommand()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Dim Script As String = IO.Path.Combine(Folder, "run.sh")
+        IO.File.WriteAllText(Script, "#!/bin/sh" & vbLf & "echo ""$1"" > out.txt" & vbLf)
+        Executable(Script)
+        Ui(Sub(f)
+               Drop(f, "DataGridViewROMsList_DragDrop", Rom(Folder, "a.bin", 1), Rom(Folder, "b.bin", 2))
+               Drop(f, "LabelZIPFileFilename_DragDrop", IO.Path.Combine(Folder, "roms.zip"))
+               f.TextBoxExternalCommand.Text = Script & " done"
+               f.MenuAction23.PerformClick()
+           End Sub)
+        Assert.Equal("done" & vbLf, WaitForFile(IO.Path.Combine(Folder, "out.txt")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(Folder, "roms.zip")))
+    End Sub
+
+    <Fact>
     Public Sub SettingsAreSavedAndLoadedBackAfterTheDefaults()
         Reset()
         Dim Colors = Ui(Function(f)

@@ -35,6 +35,34 @@ Public Class SectionTests
     End Sub
 
     <Fact>
+    Public Sub UnlockingTheExternalCommandGivesBackUndoAndRedo()
+        Reset()
+        Ui(Sub(f)
+               f.TextBoxExternalCommand.Text = "first"
+               f.TextBoxExternalCommand.Text = "second"
+               f.CheckBoxExternalCommandLock.Checked = True
+               f.CheckBoxExternalCommandLock.Checked = False
+               f.ButtonExternalCommandUndo.PerformClick()
+           End Sub)
+        Assert.Equal({"first", "True", "True"}, Ui(Function(f) {f.TextBoxExternalCommand.Text, CStr(f.ButtonExternalCommandUndo.Enabled), CStr(f.ButtonExternalCommandRedo.Enabled)}))
+    End Sub
+
+    <Fact>
+    Public Sub FoldingSectionsKeepsTheFormOpenAndColumn2AtTenPixelsOrMore()
+        Reset()
+        Dim Folder As String = NewFolder()
+        Dim Paths As String() = Enumerable.Range(1, 20).Select(Function(i) IO.Path.Combine(Folder, "a long name for ROM file number " & i & ".bin")).ToArray()
+        ' Each click is a message of its own, so the form is laid out between them.
+        Ui(Sub(f) If Not f.PictureBoxSettingsMinus.Visible Then Calls(f, "LabelSettings_Click", f, EventArgs.Empty))
+        For Each Title As String In {"LabelROMFiles_Click", "LabelROMFiles_Click", "LabelROMFiles_Click", "LabelROMFiles_Click", "LabelUnifiedROM_Click"}
+            Ui(Sub(f) Calls(f, Title, f, EventArgs.Empty))
+        Next
+        Ui(Sub(f) Drop(f, "DataGridViewROMsList_DragDrop", Paths))
+        Ui(Sub(f) Calls(f, "ResizeDataGridViewROMsList"))
+        Assert.True(Ui(Function(f) f.Visible And f.DataGridViewROMsList.Columns(2).Width >= 10))
+    End Sub
+
+    <Fact>
     Public Sub ClearFileSelectionsEmptiesEachSectionAndUndoBringsItBack()
         Reset()
         Dim Folder As String = NewFolder()

@@ -59,7 +59,7 @@ Public Module TileMixerApp
     ''' </summary>
     Public Sub Clean()
         IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "Settings.ini"))
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Tile mixer", False)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\TorreLor\Tile mixer", False)
         If IO.Directory.Exists(TestsFolder) Then IO.Directory.Delete(TestsFolder, True)
     End Sub
 
