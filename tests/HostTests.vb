@@ -46,9 +46,7 @@ Public Class HostTests
     Public Sub RunExternalCommandRunsAScriptWithItsArgumentThroughTheCmdStandIn()
         Reset()
         Dim Folder As String = NewFolder()
-        Dim Script As String = IO.Path.Combine(Folder, "run.sh")
-        IO.File.WriteAllText(Script, "#!/bin/sh" & vbLf & "echo ""$1"" > out.txt" & vbLf)
-        Executable(Script)
+        Dim Script As String = EchoScript(Folder)
         Ui(Sub(f)
                f.TextBoxExternalCommand.Text = Script & " hello"
                f.ButtonRunExternalCommand.PerformClick()

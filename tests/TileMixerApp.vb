@@ -190,6 +190,14 @@ Public Module TileMixerApp
         Process.Start("chmod", "+x """ & Script & """").WaitForExit()
     End Sub
 
+    ''' <summary>A script in the folder that writes its first argument to out.txt there.</summary>
+    Public Function EchoScript(Folder As String) As String
+        Dim Script As String = IO.Path.Combine(Folder, "run.sh")
+        IO.File.WriteAllText(Script, "#!/bin/sh" & vbLf & "echo ""$1"" > out.txt" & vbLf)
+        Executable(Script)
+        Return Script
+    End Function
+
     Public Function WaitForFile(FilePath As String) As String
         Dim Limit As Date = Now.AddSeconds(30)
         Do Until IO.File.Exists(FilePath) AndAlso New IO.FileInfo(FilePath).Length > 0
