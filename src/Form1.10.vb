@@ -228,6 +228,7 @@ Partial Public Class Form1
 				LabelUnifiedROMSizeBytes.Text = "0"
 			End Try
 			LabelUnifiedROMPath.Text = System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
+			If Mid(LabelUnifiedROMPath.Text, Len(LabelUnifiedROMPath.Text) - 1) = "\\" Then LabelUnifiedROMPath.Text = Mid(LabelUnifiedROMPath.Text, 1, Len(LabelUnifiedROMPath.Text) - 1)
 			EnableDisableActionButtons()
 			UnifiedROMNewAction()
 		End If
@@ -272,6 +273,7 @@ Partial Public Class Form1
 				LabelZIPFileSizeBytes.Text = "0"
 			End Try
 			LabelZIPFilePath.Text = System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
+			If Mid(LabelZIPFilePath.Text, Len(LabelZIPFilePath.Text) - 1) = "\\" Then LabelZIPFilePath.Text = Mid(LabelZIPFilePath.Text, 1, Len(LabelZIPFilePath.Text) - 1)
 			EnableDisableActionButtons()
 			ZIPFileNewAction()
 		End If
@@ -490,12 +492,12 @@ Partial Public Class Form1
 		ListOfFiles = CountFilesInDataGridViewROMsList()
 
 		' With two files, rows 0 and 1 are swapped whatever is selected. Otherwise the first two
-		' rows that hold a selected cell are swapped.
+		' file rows that hold a selected cell are swapped; blank rows after the files are skipped.
 		If ListOfFiles = 2 Then
 			First = 0
 			Second = 1
 		ElseIf ListOfFiles > 2 Then
-			For I = 0 To DataGridViewROMsList.RowCount - 1
+			For I = 0 To ListOfFiles - 1
 				If DataGridViewROMsList.Rows(I).Cells(0).Selected Or DataGridViewROMsList.Rows(I).Cells(1).Selected Or DataGridViewROMsList.Rows(I).Cells(2).Selected Then
 					If First = -1 Then
 						First = I

@@ -226,7 +226,7 @@ Partial Public Class Form1
         ' 61536 is SC_CLOSE and 1 is MF_GRAYED. This greys the window's close item so the form
         ' can't be closed while the worker runs. EnableButtons passes 0, MF_ENABLED, to restore
         ' it.
-        EnableMenuItem(GetSystemMenu(Me.Handle.ToInt64, 0&), 61536&, 1&)
+        EnableMenuItem(GetSystemMenu(Me.Handle, 0), 61536, 1)
 
     End Sub
 
@@ -274,7 +274,7 @@ Partial Public Class Form1
         ButtonExit.Enabled = True
         MenuExit.Enabled = True
 
-        EnableMenuItem(GetSystemMenu(Me.Handle.ToInt64, 0&), 61536&, 0&)
+        EnableMenuItem(GetSystemMenu(Me.Handle, 0), 61536, 0)
 
         ' This runs last, after every button has its final enabled state.
         FixJoinedButtons()
@@ -284,7 +284,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' ActionFlag selects the work: 1 joins, 2 separates, 3 builds the ZIP. Progress values travel
     ''' in UserState, not in the percentage argument. UserState 0 means started and 100 means
-    ''' finished, and only the 100 path in ProgressChanged calls EnableButtons.
+    ''' finished. The 100 path in ProgressChanged calls EnableButtons, or RunWorkerCompleted after
+    ''' an error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
@@ -403,6 +404,8 @@ Partial Public Class Form1
                     End If
                     BackgroundWorker1.ReportProgress(0, 100)
                 Catch ex As Exception
+                    ' A missing file or a locked archive is handed on to RunWorkerCompleted.
+                    Throw
                 End Try
 
         End Select
@@ -478,7 +481,8 @@ Partial Public Class Form1
                         RefreshlZIPFileSize()
                 End Select
 
-                ' Buttons come back only here, once the action has reported completion.
+                ' Buttons come back here once the action has reported completion, or in
+                ' RunWorkerCompleted after an error.
                 EnableButtons()
                 ControlInformation.Text = ""
                 ProgressBar1.Value = 100
@@ -493,6 +497,21 @@ Partial Public Class Form1
 
         End Select
 
+    End Sub
+
+    ''' <summary>
+    ''' A step that throws never reports 100, so its error is shown here in red and the buttons
+    ''' come back. A chain stops at the failed step.
+    ''' </summary>
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            AppendToConsole(e.Error.Message, "Red", False)
+            NextActionFlag = False
+            ActionFlag = 0
+            EnableButtons()
+            ControlInformation.Text = ""
+            ProgressBar1.Value = 0
+        End If
     End Sub
 
     Private Sub ButtonClearROMsList_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonClearROMsList.EnabledChanged

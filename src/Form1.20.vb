@@ -114,7 +114,7 @@ Partial Public Class Form1
         PictureBoxROMFilesMinus.Visible = True
         PictureBoxROMFilesPlus.Visible = False
         LabelROMFiles.ForeColor = GroupBoxLanguage.ForeColor
-        If PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
+        If PictureBoxSettingsMinus.Visible = True And PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
             EnableDisableClearSaveFileSelections()
             MenuOpenFileSelections.Enabled = True
             RefreshRecentFileSelections()
@@ -143,7 +143,7 @@ Partial Public Class Form1
         PictureBoxUnifiedROMMinus.Visible = True
         PictureBoxUnifiedROMPlus.Visible = False
         LabelUnifiedROM.ForeColor = GroupBoxLanguage.ForeColor
-        If PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
+        If PictureBoxSettingsMinus.Visible = True And PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
             EnableDisableClearSaveFileSelections()
             MenuOpenFileSelections.Enabled = True
             RefreshRecentFileSelections()
@@ -179,7 +179,7 @@ Partial Public Class Form1
         PictureBoxZIPFileMinus.Visible = True
         PictureBoxZIPFilePlus.Visible = False
         LabelZIPFile.ForeColor = GroupBoxLanguage.ForeColor
-        If PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
+        If PictureBoxSettingsMinus.Visible = True And PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
             EnableDisableClearSaveFileSelections()
             MenuOpenFileSelections.Enabled = True
             RefreshRecentFileSelections()
@@ -213,7 +213,7 @@ Partial Public Class Form1
         PictureBoxExternalCommandMinus.Visible = True
         PictureBoxExternalCommandPlus.Visible = False
         LabelExternalCommand.ForeColor = GroupBoxLanguage.ForeColor
-        If PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
+        If PictureBoxSettingsMinus.Visible = True And PictureBoxROMFilesMinus.Visible = True And PictureBoxUnifiedROMMinus.Visible = True And PictureBoxZIPFileMinus.Visible = True And PictureBoxExternalCommandMinus.Visible = True Then
             EnableDisableClearSaveFileSelections()
             MenuOpenFileSelections.Enabled = True
             RefreshRecentFileSelections()

@@ -630,6 +630,7 @@ Partial Public Class Form1
                 ButtonAddROMInZIPFile.Visible = True
                 ButtonRunExternalCommand.Visible = True
                 Button12.Visible = False
+                Button23.Visible = False
                 Button123.Visible = False
             ElseIf ButtonSeparateROMFiles.Enabled And Not ButtonAddROMInZIPFile.Enabled And Not ButtonRunExternalCommand.Enabled Then
                 ButtonSeparateROMFiles.Visible = True

@@ -215,6 +215,7 @@ Partial Public Class Form1
         End Try
         ' The path label always ends with a backslash.
         LabelUnifiedROMPath.Text = IO.Path.GetDirectoryName(Path) + "\"
+        If Mid(LabelUnifiedROMPath.Text, Len(LabelUnifiedROMPath.Text) - 1) = "\\" Then LabelUnifiedROMPath.Text = Mid(LabelUnifiedROMPath.Text, 1, Len(LabelUnifiedROMPath.Text) - 1)
 
 
         'Check if the action is feasible
@@ -329,6 +330,7 @@ Partial Public Class Form1
             LabelZIPFileSizeBytes.Text = "0"
         End Try
         LabelZIPFilePath.Text = IO.Path.GetDirectoryName(Path) + "\"
+        If Mid(LabelZIPFilePath.Text, Len(LabelZIPFilePath.Text) - 1) = "\\" Then LabelZIPFilePath.Text = Mid(LabelZIPFilePath.Text, 1, Len(LabelZIPFilePath.Text) - 1)
 
 
         'Check if the action is feasible
@@ -581,6 +583,7 @@ Partial Public Class Form1
 
             'Try to add custom image for custom language radio button and menu icon
             RadioButtonCustomLanguage.Image = Nothing
+            MenuCustomLanguage.Image = Nothing
             Try
                 ' "Icon" names a file inside the images folder under the languages folder. If it
                 ' is missing or unreadable, the icon is simply left out.
@@ -637,9 +640,10 @@ Partial Public Class Form1
             maxdimension = Math.Max(width, height)
             ExtendedImage = New Bitmap(maxdimension, maxdimension)
             Dim graphic As Graphics = Graphics.FromImage(ExtendedImage)
-            Graphics.FromImage(ExtendedImage).FillRectangle(Brushes.Transparent, 0, 0, maxdimension, maxdimension)
+            graphic.FillRectangle(Brushes.Transparent, 0, 0, maxdimension, maxdimension)
             Dim rectangle As New Rectangle(Math.Floor(((maxdimension - width) / 2)), Math.Floor(((maxdimension - height) / 2)), width, height)
             graphic.DrawImage(InitialImage, rectangle)
+            graphic.Dispose()
             Return ExtendedImage
         End If
     End Function

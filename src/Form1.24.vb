@@ -319,9 +319,7 @@ Partial Public Class Form1
                 LanguageinGreek = "Κέτσουα"
             Case "Romanian"
                 LanguageinGreek = "Ρουμανικά"
-                ' Assigning an empty string here has the same effect as leaving the variable
-                ' unset. The genitive request returns the nominative.
-                LanguageinGreekG = ""
+                LanguageinGreekG = "Ρουμανικών"
             Case "Russian"
                 LanguageinGreek = "Ρωσικά"
                 LanguageinGreekG = "Ρωσικών"

@@ -264,16 +264,16 @@ Partial Public Class Form1
     End Function
     Private Function SettingsLabelsAllowanceRight() As Integer
         'Calculate the free space between the system of the compared controls and the edge of the group box
-        'They will all have the same distance to the checkboxes, so we begin by choosing the label with the longest text
-        Dim LeftColumnWidth As Integer = TextRenderer.MeasureText(LabelAlwaysOnTop.Text, LabelAlwaysOnTop.Font).Width
-        LeftColumnWidth = Math.Max(LeftColumnWidth, TextRenderer.MeasureText(LabelShowTooltips.Text, LabelShowTooltips.Font).Width)
-        LeftColumnWidth = Math.Max(LeftColumnWidth, TextRenderer.MeasureText(LabelShowButtonInformation.Text, LabelShowButtonInformation.Font).Width)
-        LeftColumnWidth = Math.Max(LeftColumnWidth, TextRenderer.MeasureText(LabelIncludeColorsInTMFSFiles.Text, LabelIncludeColorsInTMFSFiles.Font).Width)
-        LeftColumnWidth = Math.Max(LeftColumnWidth, TextRenderer.MeasureText(LabelLoadSettingsAtStartup.Text, LabelLoadSettingsAtStartup.Font).Width)
-        LeftColumnWidth = Math.Max(LeftColumnWidth, TextRenderer.MeasureText(LabelLoadMostRecentFileSelectionsFileAtStartup.Text, LabelLoadMostRecentFileSelectionsFileAtStartup.Font).Width)
-        LeftColumnWidth = Math.Max(LeftColumnWidth, TextRenderer.MeasureText(LabelShowTipsAndTricksAtStartup.Text, LabelShowTipsAndTricksAtStartup.Font).Width)
+        'They will all have the same distance to the checkboxes, so we begin by choosing the label of the right column with the longest text
+        Dim RightColumnWidth As Integer = TextRenderer.MeasureText(LabelAskBeforeOverwritingROMFiles.Text, LabelAskBeforeOverwritingROMFiles.Font).Width
+        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelAskBeforeOverwritingUnifiedROMFile.Text, LabelAskBeforeOverwritingUnifiedROMFile.Font).Width)
+        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelAskBeforeOverwritingZIPFile.Text, LabelAskBeforeOverwritingZIPFile.Font).Width)
+        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelAskBeforeOverwritingFileSelectionsFiles.Text, LabelAskBeforeOverwritingFileSelectionsFiles.Font).Width)
+        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelJoinButtons12.Text, LabelJoinButtons12.Font).Width)
+        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelJoinButtons23.Text, LabelJoinButtons23.Font).Width)
+        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelJoinButtons123.Text, LabelJoinButtons123.Font).Width)
 
-        Return GroupBoxSettings.Width - LabelAskBeforeOverwritingROMFiles.Left - 6 - LeftColumnWidth
+        Return GroupBoxSettings.Width - LabelAskBeforeOverwritingROMFiles.Left - 6 - RightColumnWidth
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>

@@ -16,8 +16,8 @@ Partial Public Class Form1
     End Function
     Private Function GetTaskbarPosition() As String
         If GetTaskbarHeight() = 0 And GetTaskbarWidth() = 0 Then Return "Hidden"
-        If Screen.FromControl(Me).WorkingArea.Top > 0 Then Return "Top"
-        If Screen.FromControl(Me).WorkingArea.Bottom < Screen.FromControl(Me).Bounds.Height Then Return "Bottom"
+        If Screen.FromControl(Me).WorkingArea.Top > Screen.FromControl(Me).Bounds.Top Then Return "Top"
+        If Screen.FromControl(Me).WorkingArea.Bottom < Screen.FromControl(Me).Bounds.Bottom Then Return "Bottom"
         ' The working area starts at the screen's left edge, so the taskbar is on the right.
         If Screen.FromControl(Me).WorkingArea.Left = Screen.FromControl(Me).Bounds.Left Then Return "Right"
         Return "Left"

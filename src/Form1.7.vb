@@ -348,7 +348,7 @@ Partial Public Class Form1
         ButtonExternalCommandCMD.Tag = GetCustomLanguageValue("ButtonExternalCommandCMDTag")
         ButtonExternalCommandBackColor.Tag = GetCustomLanguageValue("ButtonExternalCommandBackColorTag")
         ButtonExternalCommandFontColor.Tag = GetCustomLanguageValue("ButtonExternalCommandFontColorTag")
-        TextBoxExternalCommand.Tag = GetCustomLanguageValue("ButtonExternalCommandTag")
+        TextBoxExternalCommand.Tag = GetCustomLanguageValue("TextBoxExternalCommandTag")
 
         'Language buttons tags...
         RadioButtonGreek.Tag = GetCustomLanguageValue("RadioButtonGreekTag")

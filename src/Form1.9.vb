@@ -198,11 +198,13 @@ Partial Public Class Form1
 			End If
 		Else
 			Try
-				' SetCurrentDirectory throws when the folder from ExtractPath does not exist,
-				' which lands in the Catch before any process starts.
-				Directory.SetCurrentDirectory(ExtractPath(Command))
+				' The command runs in the folder from ExtractPath when it exists. A plain command
+				' name, or one whose arguments hold slashes, has no such folder and runs in the
+				' current one.
+				Dim CommandFolder As String = If(Directory.Exists(ExtractPath(Command)), ExtractPath(Command), PreviousFolder)
+				Directory.SetCurrentDirectory(CommandFolder)
 				Dim startInfo1 = New ProcessStartInfo() With {
-					.WorkingDirectory = ExtractPath(Command),
+					.WorkingDirectory = CommandFolder,
 					.FileName = "cmd",
 					.Arguments = """" & "/c " & Command & """",
 					.WindowStyle = ProcessWindowStyle.Hidden

@@ -120,8 +120,8 @@ Partial Public Class Form1
     Friend WithEvents ButtonOpenSettings As System.Windows.Forms.Button
 
     'For removing the close(X) button.
-    Private Declare Function GetSystemMenu Lib "user32" (ByVal hwnd As Long, ByVal bRevert As Long) As Long
-    Private Declare Function EnableMenuItem Lib "user32" (ByVal hMenu As Long, ByVal wIDEnableItem As Long, ByVal wEnable As Long) As Long
+    Private Declare Function GetSystemMenu Lib "user32" (ByVal hwnd As IntPtr, ByVal bRevert As Integer) As IntPtr
+    Private Declare Function EnableMenuItem Lib "user32" (ByVal hMenu As IntPtr, ByVal wIDEnableItem As Integer, ByVal wEnable As Integer) As Integer
 
     ''' <summary>
     ''' Shared, so it can be called without a form instance. SetLastError is set, so after a failed

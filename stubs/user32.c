@@ -3,5 +3,5 @@
    GetSystemMetrics answers a window border thickness for SM_CXFRAME (32) and 0 otherwise;
    GetSystemMenu and EnableMenuItem change nothing. */
 int GetSystemMetrics(int index) { return index == 32 ? 4 : 0; }
-long GetSystemMenu(long hwnd, long revert) { return 0; }
-long EnableMenuItem(long menu, long item, long enable) { return 0; }
+void *GetSystemMenu(void *hwnd, int revert) { return 0; }
+int EnableMenuItem(void *menu, unsigned int item, unsigned int enable) { return 0; }

@@ -92,6 +92,17 @@ Public Class ActionTests
             Assert.Equal({"a.bin", "b.bin"}, Archive.Entries.Select(Function(Entry) Entry.FullName).ToArray())
         End Using
         Assert.Equal(CStr(New IO.FileInfo(Zip).Length), Ui(Function(f) f.LabelZIPFileSizeBytes.Text))
+        ' A ZIP whose folder is gone fails in the worker; the error is shown and the buttons come back.
+        Dim Gone As String = NewFolder()
+        Ui(Sub(f)
+               Drop(f, "LabelZIPFileFilename_DragDrop", IO.Path.Combine(Gone, "roms.zip"))
+               f.TextBoxConsole.Text = ""
+           End Sub)
+        IO.Directory.Delete(Gone)
+        Ui(Sub(f) f.ButtonAddROMInZIPFile.PerformClick())
+        WaitFor(Function(f) f.ButtonAddROMInZIPFile.Enabled And f.ButtonExit.Enabled)
+        Assert.Contains(Gone, Console())
+        Assert.DoesNotContain("ZIP file created.", Console())
     End Sub
 
     <Fact>

@@ -53,6 +53,13 @@ Public Class HostTests
            End Sub)
         Assert.Equal("hello" & vbLf, WaitForFile(IO.Path.Combine(Folder, "out.txt")))
         Assert.Contains("Executing command " & Script & " hello.", Console())
+        ' A plain command name runs too, though the text before its last slash is no folder.
+        Dim Copy As String = IO.Path.Combine(Folder, "copy.txt")
+        Ui(Sub(f)
+               f.TextBoxExternalCommand.Text = "cp " & IO.Path.Combine(Folder, "out.txt") & " " & Copy
+               f.ButtonRunExternalCommand.PerformClick()
+           End Sub)
+        Assert.Equal("hello" & vbLf, WaitForFile(Copy))
     End Sub
 
     <Fact>
