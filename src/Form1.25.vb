@@ -199,6 +199,10 @@ Partial Public Class Form1
             ' left at the smallest size.
             LabelNameReference.Font = MyFontsArray(i)
         Next
+        ' The fonts of this search that the control does not keep are released.
+        For Each MyFont As Font In MyFontsArray
+            If MyFont IsNot Nothing AndAlso MyFont IsNot LabelNameReference.Font Then MyFont.Dispose()
+        Next
     End Sub
     ''' <summary>
     ''' Only CheckBoxAskBeforeOverwritingROMFiles.Left is set directly anywhere. This copies it to
