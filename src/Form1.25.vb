@@ -268,16 +268,9 @@ Partial Public Class Form1
     End Function
     Private Function SettingsLabelsAllowanceRight() As Integer
         'Calculate the free space between the system of the compared controls and the edge of the group box
-        'They will all have the same distance to the checkboxes, so we begin by choosing the label of the right column with the longest text
-        Dim RightColumnWidth As Integer = TextRenderer.MeasureText(LabelAskBeforeOverwritingROMFiles.Text, LabelAskBeforeOverwritingROMFiles.Font).Width
-        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelAskBeforeOverwritingUnifiedROMFile.Text, LabelAskBeforeOverwritingUnifiedROMFile.Font).Width)
-        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelAskBeforeOverwritingZIPFile.Text, LabelAskBeforeOverwritingZIPFile.Font).Width)
-        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelAskBeforeOverwritingFileSelectionsFiles.Text, LabelAskBeforeOverwritingFileSelectionsFiles.Font).Width)
-        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelJoinButtons12.Text, LabelJoinButtons12.Font).Width)
-        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelJoinButtons23.Text, LabelJoinButtons23.Font).Width)
-        RightColumnWidth = Math.Max(RightColumnWidth, TextRenderer.MeasureText(LabelJoinButtons123.Text, LabelJoinButtons123.Font).Width)
-
-        Return GroupBoxSettings.Width - LabelAskBeforeOverwritingROMFiles.Left - 6 - RightColumnWidth
+        'SettingsLabelsExcess already measures the longest text of the right column against its labels' width, so the free space is what
+        'the group box leaves right of those labels, less that excess
+        Return GroupBoxSettings.Width - LabelAskBeforeOverwritingROMFiles.Left - LabelAskBeforeOverwritingROMFiles.Width - SettingsLabelsExcess()
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
