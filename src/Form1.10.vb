@@ -183,7 +183,7 @@ Partial Public Class Form1
 			If ROMsListNewActionFlag = False Then ROMsListNewAction()
 			DataGridViewROMsList.Height = DataGridViewROMsListHeight()
 		End If
-		DisabledButtonsTextGroupBoxRΟΜFiles()
+		DisabledButtonsTextGroupBoxROMFiles()
 		DisabledButtonsInForm()
 	End Sub
 
@@ -232,7 +232,7 @@ Partial Public Class Form1
 			EnableDisableActionButtons()
 			UnifiedROMNewAction()
 		End If
-		DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+		DisabledButtonsTextGroupBoxUnifiedROM()
 		DisabledButtonsInForm()
 	End Sub
 
@@ -299,7 +299,7 @@ Partial Public Class Form1
 	''' </summary>
 	Private Sub ButtonROMsListUndo_Click(sender As Object, e As EventArgs) Handles ButtonROMsListUndo.Click
 		ROMsListNewUndo()
-		DisabledButtonsTextGroupBoxRΟΜFiles()
+		DisabledButtonsTextGroupBoxROMFiles()
 		DisabledButtonsInForm()
 		EnableDisableUpDownButtons()
 		DataGridViewROMsList.Height = DataGridViewROMsListHeight()
@@ -307,7 +307,7 @@ Partial Public Class Form1
 
 	Private Sub ButtonROMsListRedo_Click(sender As Object, e As EventArgs) Handles ButtonROMsListRedo.Click
 		ROMsListNewRedo()
-		DisabledButtonsTextGroupBoxRΟΜFiles()
+		DisabledButtonsTextGroupBoxROMFiles()
 		DisabledButtonsInForm()
 		EnableDisableUpDownButtons()
 		DataGridViewROMsList.Height = DataGridViewROMsListHeight()
@@ -315,13 +315,13 @@ Partial Public Class Form1
 
 	Private Sub ButtonUnifiedROMUndo_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMUndo.Click
 		UnifiedROMNewUndo()
-		DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+		DisabledButtonsTextGroupBoxUnifiedROM()
 		DisabledButtonsInForm()
 	End Sub
 
 	Private Sub ButtonUnifiedROMRedo_Click(sender As Object, e As EventArgs) Handles ButtonUnifiedROMRedo.Click
 		UnifiedROMNewRedo()
-		DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+		DisabledButtonsTextGroupBoxUnifiedROM()
 		DisabledButtonsInForm()
 	End Sub
 
@@ -392,7 +392,7 @@ Partial Public Class Form1
 		If IsDataGridViewROMsListEmpty() Then ButtonClearROMsList.Enabled = False
 		EnableDisableROMsListExplorerCMDButtons()
 		If ROMsListNewActionFlag = False Then ROMsListNewAction()
-		DisabledButtonsTextGroupBoxRΟΜFiles()
+		DisabledButtonsTextGroupBoxROMFiles()
 		DisabledButtonsInForm()
 		DataGridViewROMsList.Height = DataGridViewROMsListHeight()
 		ResizeDataGridViewROMsList()

@@ -266,8 +266,8 @@ Partial Public Class Form1
                 EnableDisableExternalCommandUndoRedoButtons()
                 EnableDisableClearSaveFileSelections()
 
-                DisabledButtonsTextGroupBoxRΟΜFiles()
-                DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+                DisabledButtonsTextGroupBoxROMFiles()
+                DisabledButtonsTextGroupBoxUnifiedROM()
                 DisabledButtonsTextGroupBoxZIPFile()
                 DisabledButtonsTextGroupBoxExternalCommand()
                 DisabledButtonsInForm()

@@ -154,7 +154,7 @@ Partial Public Class Form1
     ''' text. An enabled child receives its own MouseMove, so this handler only runs over disabled
     ''' children or over empty parts of the group box.
     ''' </summary>
-    Private Sub GroupBoxRΟΜFiles_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GroupBoxRΟΜFiles.MouseMove
+    Private Sub GroupBoxROMFiles_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GroupBoxROMFiles.MouseMove
         ' MousePosition is in screen coordinates, unlike e.Location, which is relative to the
         ' group box. Every bound below is therefore moved into screen coordinates before
         ' comparing.
@@ -164,9 +164,9 @@ Partial Public Class Form1
         ' No other container offsets are added, so the sum matches the real screen position only
         ' while the group box sits directly on the form. Example: a client origin at screen X 200
         ' and a group box Left of 10 give an offset of 210.
-        Dim GroupBoxRΟΜFiles_X_Screen_Offset As Integer = GroupBoxRΟΜFiles.Left + Me.RectangleToScreen(Me.ClientRectangle).Left
+        Dim GroupBoxROMFiles_X_Screen_Offset As Integer = GroupBoxROMFiles.Left + Me.RectangleToScreen(Me.ClientRectangle).Left
         ' This is the same as the X offset, using Top and the screen Y of the client origin.
-        Dim GroupBoxRΟΜFiles_Y_Screen_Offset As Integer = GroupBoxRΟΜFiles.Top + Me.RectangleToScreen(Me.ClientRectangle).Top
+        Dim GroupBoxROMFiles_Y_Screen_Offset As Integer = GroupBoxROMFiles.Top + Me.RectangleToScreen(Me.ClientRectangle).Top
 
         ' The disabled colour is set before the tests so that any branch that exits early keeps
         ' it. Only the no-match path below puts the normal colour back.
@@ -176,48 +176,48 @@ Partial Public Class Form1
         ' with Width 75 matches only when 230 < X < 305. Branches are tried in order and the first
         ' match wins, so where two children overlap, the one tested earlier supplies the text.
         ' Enabled is never read here; the code relies on enabled children taking their own events.
-        If Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + CheckBoxProtectROMsList.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + CheckBoxProtectROMsList.Left + CheckBoxProtectROMsList.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + CheckBoxProtectROMsList.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + CheckBoxProtectROMsList.Top + CheckBoxProtectROMsList.Height Then
+        If Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + CheckBoxProtectROMsList.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + CheckBoxProtectROMsList.Left + CheckBoxProtectROMsList.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + CheckBoxProtectROMsList.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + CheckBoxProtectROMsList.Top + CheckBoxProtectROMsList.Height Then
             ControlInformation.Text = DisabledCheckBoxProtectROMsListText()
             ' Exit Sub stops the no-match reset at the end from overwriting the text and colour
             ' just set.
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonSelectROMFiles.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonSelectROMFiles.Left + ButtonSelectROMFiles.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonSelectROMFiles.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonSelectROMFiles.Top + ButtonSelectROMFiles.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonSelectROMFiles.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonSelectROMFiles.Left + ButtonSelectROMFiles.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonSelectROMFiles.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonSelectROMFiles.Top + ButtonSelectROMFiles.Height Then
             ControlInformation.Text = DisabledButtonSelectROMFilesText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonClearROMsList.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonClearROMsList.Left + ButtonClearROMsList.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonClearROMsList.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonClearROMsList.Top + ButtonClearROMsList.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonClearROMsList.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonClearROMsList.Left + ButtonClearROMsList.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonClearROMsList.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonClearROMsList.Top + ButtonClearROMsList.Height Then
             ControlInformation.Text = DisabledButtonClearROMsListText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListUndo.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListUndo.Left + ButtonROMsListUndo.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListUndo.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListUndo.Top + ButtonROMsListUndo.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListUndo.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListUndo.Left + ButtonROMsListUndo.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListUndo.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListUndo.Top + ButtonROMsListUndo.Height Then
             ControlInformation.Text = DisabledButtonROMsListUndoText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListRedo.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListRedo.Left + ButtonROMsListRedo.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListRedo.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListRedo.Top + ButtonROMsListRedo.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListRedo.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListRedo.Left + ButtonROMsListRedo.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListRedo.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListRedo.Top + ButtonROMsListRedo.Height Then
             ControlInformation.Text = DisabledButtonROMsListRedoText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListExplorer.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListExplorer.Left + ButtonROMsListExplorer.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListExplorer.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListExplorer.Top + ButtonROMsListExplorer.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListExplorer.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListExplorer.Left + ButtonROMsListExplorer.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListExplorer.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListExplorer.Top + ButtonROMsListExplorer.Height Then
             ControlInformation.Text = DisabledButtonROMsListExplorerText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListCMD.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListCMD.Left + ButtonROMsListCMD.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListCMD.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListCMD.Top + ButtonROMsListCMD.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListCMD.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListCMD.Left + ButtonROMsListCMD.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListCMD.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListCMD.Top + ButtonROMsListCMD.Height Then
             ControlInformation.Text = DisabledButtonROMsListCMDText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListBackColor.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListBackColor.Left + ButtonROMsListBackColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListBackColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListBackColor.Top + ButtonROMsListBackColor.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListBackColor.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListBackColor.Left + ButtonROMsListBackColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListBackColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListBackColor.Top + ButtonROMsListBackColor.Height Then
             ControlInformation.Text = DisabledButtonROMsListBackColorText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListFontColor.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListFontColor.Left + ButtonROMsListFontColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListFontColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListFontColor.Top + ButtonROMsListFontColor.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListFontColor.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListFontColor.Left + ButtonROMsListFontColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListFontColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListFontColor.Top + ButtonROMsListFontColor.Height Then
             ControlInformation.Text = DisabledButtonROMsListFontColorText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListDeleteRow.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListDeleteRow.Left + ButtonROMsListDeleteRow.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListDeleteRow.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListDeleteRow.Top + ButtonROMsListDeleteRow.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListDeleteRow.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListDeleteRow.Left + ButtonROMsListDeleteRow.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListDeleteRow.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListDeleteRow.Top + ButtonROMsListDeleteRow.Height Then
             ControlInformation.Text = DisabledButtonROMsListDeleteRowText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListSwitchRows.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListSwitchRows.Left + ButtonROMsListSwitchRows.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListSwitchRows.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListSwitchRows.Top + ButtonROMsListSwitchRows.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListSwitchRows.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListSwitchRows.Left + ButtonROMsListSwitchRows.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListSwitchRows.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListSwitchRows.Top + ButtonROMsListSwitchRows.Height Then
             ControlInformation.Text = DisabledButtonROMsListSwitchRowsText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListMoveRowsUp.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListMoveRowsUp.Left + ButtonROMsListMoveRowsUp.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListMoveRowsUp.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListMoveRowsUp.Top + ButtonROMsListMoveRowsUp.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListMoveRowsUp.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListMoveRowsUp.Left + ButtonROMsListMoveRowsUp.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListMoveRowsUp.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListMoveRowsUp.Top + ButtonROMsListMoveRowsUp.Height Then
             ControlInformation.Text = DisabledButtonROMsListMoveRowsUpText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListMoveRowsDown.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + ButtonROMsListMoveRowsDown.Left + ButtonROMsListMoveRowsDown.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListMoveRowsDown.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + ButtonROMsListMoveRowsDown.Top + ButtonROMsListMoveRowsDown.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListMoveRowsDown.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + ButtonROMsListMoveRowsDown.Left + ButtonROMsListMoveRowsDown.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListMoveRowsDown.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + ButtonROMsListMoveRowsDown.Top + ButtonROMsListMoveRowsDown.Height Then
             ControlInformation.Text = DisabledButtonROMsListMoveRowsDownText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxRΟΜFiles_X_Screen_Offset + CheckBoxROMsListGrid.Left And Cursor_X_Screen_Coordinates < GroupBoxRΟΜFiles_X_Screen_Offset + CheckBoxROMsListGrid.Left + CheckBoxROMsListGrid.Width And Cursor_Y_Screen_Coordinates > GroupBoxRΟΜFiles_Y_Screen_Offset + CheckBoxROMsListGrid.Top And Cursor_Y_Screen_Coordinates < GroupBoxRΟΜFiles_Y_Screen_Offset + CheckBoxROMsListGrid.Top + CheckBoxROMsListGrid.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxROMFiles_X_Screen_Offset + CheckBoxROMsListGrid.Left And Cursor_X_Screen_Coordinates < GroupBoxROMFiles_X_Screen_Offset + CheckBoxROMsListGrid.Left + CheckBoxROMsListGrid.Width And Cursor_Y_Screen_Coordinates > GroupBoxROMFiles_Y_Screen_Offset + CheckBoxROMsListGrid.Top And Cursor_Y_Screen_Coordinates < GroupBoxROMFiles_Y_Screen_Offset + CheckBoxROMsListGrid.Top + CheckBoxROMsListGrid.Height Then
             ControlInformation.Text = DisabledCheckBoxROMsListGridText()
             Exit Sub
         End If
@@ -231,7 +231,7 @@ Partial Public Class Form1
     ''' Only the text is cleared here; the colour stays as it was. That is why every MouseMove
     ''' handler sets a colour before setting text.
     ''' </summary>
-    Private Sub GroupBoxRΟΜFiles_MouseLeave(sender As Object, e As EventArgs) Handles GroupBoxRΟΜFiles.MouseLeave
+    Private Sub GroupBoxROMFiles_MouseLeave(sender As Object, e As EventArgs) Handles GroupBoxROMFiles.MouseLeave
         ControlInformation.Text = ""
     End Sub
 
@@ -392,41 +392,41 @@ Partial Public Class Form1
     ''' unified ROM area. It has the same screen-coordinate offsets, the same strict edge tests and
     ''' the same first-match order.
     ''' </summary>
-    Private Sub GroupBoxUnifiedRΟΜ_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GroupBoxUnifiedRΟΜ.MouseMove
+    Private Sub GroupBoxUnifiedROM_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GroupBoxUnifiedROM.MouseMove
         Dim Cursor_X_Screen_Coordinates As Integer = MousePosition.X
         Dim Cursor_Y_Screen_Coordinates As Integer = MousePosition.Y
-        Dim GroupBoxUnifiedRΟΜ_X_Screen_Offset As Integer = GroupBoxUnifiedRΟΜ.Left + Me.RectangleToScreen(Me.ClientRectangle).Left
-        Dim GroupBoxUnifiedRΟΜ_Y_Screen_Offset As Integer = GroupBoxUnifiedRΟΜ.Top + Me.RectangleToScreen(Me.ClientRectangle).Top
+        Dim GroupBoxUnifiedROM_X_Screen_Offset As Integer = GroupBoxUnifiedROM.Left + Me.RectangleToScreen(Me.ClientRectangle).Left
+        Dim GroupBoxUnifiedROM_Y_Screen_Offset As Integer = GroupBoxUnifiedROM.Top + Me.RectangleToScreen(Me.ClientRectangle).Top
 
         ' As above, the disabled colour is applied first and kept by each early exit.
         ControlInformationDisabledButtonColor()
         ' The lock check box is tested first, so it wins over any later control whose bounds
         ' overlap it.
-        If Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + CheckBoxUnifiedROMLock.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + CheckBoxUnifiedROMLock.Left + CheckBoxUnifiedROMLock.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + CheckBoxUnifiedROMLock.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + CheckBoxUnifiedROMLock.Top + CheckBoxUnifiedROMLock.Height Then
+        If Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + CheckBoxUnifiedROMLock.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + CheckBoxUnifiedROMLock.Left + CheckBoxUnifiedROMLock.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + CheckBoxUnifiedROMLock.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + CheckBoxUnifiedROMLock.Top + CheckBoxUnifiedROMLock.Height Then
             ControlInformation.Text = DisabledCheckBoxUnifiedROMLockText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMSelect.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMSelect.Left + ButtonUnifiedROMSelect.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMSelect.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMSelect.Top + ButtonUnifiedROMSelect.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMSelect.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMSelect.Left + ButtonUnifiedROMSelect.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMSelect.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMSelect.Top + ButtonUnifiedROMSelect.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMSelectText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMClear.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMClear.Left + ButtonUnifiedROMClear.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMClear.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMClear.Top + ButtonUnifiedROMClear.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMClear.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMClear.Left + ButtonUnifiedROMClear.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMClear.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMClear.Top + ButtonUnifiedROMClear.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMClearText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMUndo.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMUndo.Left + ButtonUnifiedROMUndo.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMUndo.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMUndo.Top + ButtonUnifiedROMUndo.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMUndo.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMUndo.Left + ButtonUnifiedROMUndo.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMUndo.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMUndo.Top + ButtonUnifiedROMUndo.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMUndoText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMRedo.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMRedo.Left + ButtonUnifiedROMRedo.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMRedo.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMRedo.Top + ButtonUnifiedROMRedo.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMRedo.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMRedo.Left + ButtonUnifiedROMRedo.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMRedo.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMRedo.Top + ButtonUnifiedROMRedo.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMRedoText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMExplorer.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMExplorer.Left + ButtonUnifiedROMExplorer.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMExplorer.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMExplorer.Top + ButtonUnifiedROMExplorer.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMExplorer.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMExplorer.Left + ButtonUnifiedROMExplorer.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMExplorer.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMExplorer.Top + ButtonUnifiedROMExplorer.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMExplorerText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMCMD.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMCMD.Left + ButtonUnifiedROMCMD.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMCMD.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMCMD.Top + ButtonUnifiedROMCMD.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMCMD.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMCMD.Left + ButtonUnifiedROMCMD.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMCMD.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMCMD.Top + ButtonUnifiedROMCMD.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMCMDText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMBackColor.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMBackColor.Left + ButtonUnifiedROMBackColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMBackColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMBackColor.Top + ButtonUnifiedROMBackColor.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMBackColor.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMBackColor.Left + ButtonUnifiedROMBackColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMBackColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMBackColor.Top + ButtonUnifiedROMBackColor.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMBackColorText()
             Exit Sub
-        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMFontColor.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedRΟΜ_X_Screen_Offset + ButtonUnifiedROMFontColor.Left + ButtonUnifiedROMFontColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMFontColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedRΟΜ_Y_Screen_Offset + ButtonUnifiedROMFontColor.Top + ButtonUnifiedROMFontColor.Height Then
+        ElseIf Cursor_X_Screen_Coordinates > GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMFontColor.Left And Cursor_X_Screen_Coordinates < GroupBoxUnifiedROM_X_Screen_Offset + ButtonUnifiedROMFontColor.Left + ButtonUnifiedROMFontColor.Width And Cursor_Y_Screen_Coordinates > GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMFontColor.Top And Cursor_Y_Screen_Coordinates < GroupBoxUnifiedROM_Y_Screen_Offset + ButtonUnifiedROMFontColor.Top + ButtonUnifiedROMFontColor.Height Then
             ControlInformation.Text = DisabledButtonUnifiedROMFontColorText()
             Exit Sub
         End If
@@ -439,7 +439,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' As with the ROM files group box, only the text is cleared here, not the colour.
     ''' </summary>
-    Private Sub GroupBoxUnifiedRΟΜ_MouseLeave(sender As Object, e As EventArgs) Handles GroupBoxUnifiedRΟΜ.MouseLeave
+    Private Sub GroupBoxUnifiedROM_MouseLeave(sender As Object, e As EventArgs) Handles GroupBoxUnifiedROM.MouseLeave
         ControlInformation.Text = ""
     End Sub
     Private Sub PictureBoxUnifiedROMMinus_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxUnifiedROMMinus.MouseMove

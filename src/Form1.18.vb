@@ -193,7 +193,7 @@ Partial Public Class Form1
     ''' either changes. GetCustomLanguageValue is read on every call, so the custom texts follow
     ''' whichever custom language is loaded at that time.
     ''' </summary>
-    Private Sub DisabledButtonsTextGroupBoxRΟΜFiles()
+    Private Sub DisabledButtonsTextGroupBoxROMFiles()
         ' While the list is protected, every other button in the group reports the Select ROM
         ' files reason, so the Select texts must already be set before this runs. Each assignment
         ' copies the string held at this moment; a later change to a Select text does not reach
@@ -296,7 +296,7 @@ Partial Public Class Form1
     ''' locked, every button copies the Select texts, which must be set before this runs. The Select
     ''' texts themselves are never changed here.
     ''' </summary>
-    Private Sub DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+    Private Sub DisabledButtonsTextGroupBoxUnifiedROM()
         ' These fields are copied from the Select texts now, so changing the Select texts later
         ' leaves them stale until the next call.
         If CheckBoxUnifiedROMLock.Checked = True Then

@@ -4,9 +4,9 @@ Partial Class Form1
     Friend WithEvents PictureBoxTileMixerLogo As PictureBox
     Friend WithEvents TextBoxConsole As TextBox
     Friend WithEvents PictureBoxTorreLorLogo As PictureBox
-    Friend WithEvents GroupBoxRΟΜFiles As GroupBox
+    Friend WithEvents GroupBoxROMFiles As GroupBox
     Friend WithEvents LabelROMFiles As Label
-    Friend WithEvents GroupBoxUnifiedRΟΜ As GroupBox
+    Friend WithEvents GroupBoxUnifiedROM As GroupBox
     Friend WithEvents LabelUnifiedROM As Label
     Friend WithEvents GroupBoxZIPFile As GroupBox
     Friend WithEvents LabelZIPFile As Label

@@ -41,7 +41,7 @@ Partial Public Class Form1
     ''' </summary>
     Friend TaskbarHeight As Int32 = GetTaskbarHeight()
     Friend TaskbarPosition As String = GetTaskbarPosition()
-    Friend GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight As Int32 = 56
+    Friend GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight As Int32 = 56
     Friend SettingsFileFilename As String = "Settings.ini"
     ''' <summary>
     ''' The settings file lives in the executable's own folder, not in the user's profile.
@@ -270,8 +270,8 @@ Partial Public Class Form1
         UndoExternalCommand(0) = ""
 
         ' Translate disabled buttons
-        DisabledButtonsTextGroupBoxRΟΜFiles()
-        DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+        DisabledButtonsTextGroupBoxROMFiles()
+        DisabledButtonsTextGroupBoxUnifiedROM()
         DisabledButtonsTextGroupBoxZIPFile()
         DisabledButtonsTextGroupBoxExternalCommand()
         DisabledButtonsInForm()

@@ -132,7 +132,7 @@ Partial Public Class Form1
         MenuClearFileSelections.Enabled = False
         MenuOpenFileSelections.Enabled = False
         RecentFileSelections.Enabled = False
-        GroupBoxUnifiedRΟΜ.Height = CheckBoxUnifiedROMLock.Top + 1
+        GroupBoxUnifiedROM.Height = CheckBoxUnifiedROMLock.Top + 1
         DataGridViewROMsList.Height = DataGridViewROMsListHeight()
         FixTopPositionOfControls()
         ResizeDataGridViewROMsList()
@@ -148,7 +148,7 @@ Partial Public Class Form1
             MenuOpenFileSelections.Enabled = True
             RefreshRecentFileSelections()
         End If
-        GroupBoxUnifiedRΟΜ.Height = LabelUnifiedROMFilename.Top + LabelUnifiedROMFilename.Height + 8
+        GroupBoxUnifiedROM.Height = LabelUnifiedROMFilename.Top + LabelUnifiedROMFilename.Height + 8
         DataGridViewROMsList.Height = DataGridViewROMsListHeight()
         ' The height, position and resize steps run twice so that the second run uses the
         ' positions and sizes the first run produced.

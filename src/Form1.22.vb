@@ -171,9 +171,9 @@ Partial Public Class Form1
         ' Setting the grid's height here raises its SizeChanged, whose handler runs this method
         ' again from the top. The clamp applies only while the list is expanded.
         If PictureBoxROMFilesMinus.Visible AndAlso DataGridViewROMsList.Height > DataGridViewROMsListMaximumHeight() Then DataGridViewROMsList.Height = DataGridViewROMsListMaximumHeight()
-        GroupBoxRΟΜFiles.Top = GroupBoxSettings.Top + GroupBoxSettings.Height - 7
-        GroupBoxUnifiedRΟΜ.Top = GroupBoxRΟΜFiles.Top + GroupBoxRΟΜFiles.Height - 7
-        GroupBoxZIPFile.Top = GroupBoxUnifiedRΟΜ.Top + GroupBoxUnifiedRΟΜ.Height - 7
+        GroupBoxROMFiles.Top = GroupBoxSettings.Top + GroupBoxSettings.Height - 7
+        GroupBoxUnifiedROM.Top = GroupBoxROMFiles.Top + GroupBoxROMFiles.Height - 7
+        GroupBoxZIPFile.Top = GroupBoxUnifiedROM.Top + GroupBoxUnifiedROM.Height - 7
         GroupBoxExternalCommand.Top = GroupBoxZIPFile.Top + GroupBoxZIPFile.Height - 7
         ProgressBar1.Top = GroupBoxExternalCommand.Top + GroupBoxExternalCommand.Height + 6
         ButtonJoinROMFiles.Top = ProgressBar1.Top + ProgressBar1.Height + 7
@@ -247,7 +247,7 @@ Partial Public Class Form1
     Private Sub DataGridViewROMsList_SizeChanged(sender As Object, e As EventArgs) Handles DataGridViewROMsList.SizeChanged
 
         Me.SuspendLayout()
-        FixGroupBoxRΟΜFilesHeight()
+        FixGroupBoxROMFilesHeight()
         FixTopPositionOfControls()
         MoveFormIfNeeded()
         Me.ResumeLayout()
@@ -311,12 +311,12 @@ Partial Public Class Form1
     ''' Expanded, the box is the grid height plus a fixed margin. Collapsed, it ends one pixel below
     ''' the top of CheckBoxProtectROMsList, hiding the grid.
     ''' </summary>
-    Private Sub FixGroupBoxRΟΜFilesHeight()
+    Private Sub FixGroupBoxROMFilesHeight()
 
         If PictureBoxROMFilesMinus.Visible Then
-            GroupBoxRΟΜFiles.Height = DataGridViewROMsList.Height + GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight
+            GroupBoxROMFiles.Height = DataGridViewROMsList.Height + GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight
         Else
-            GroupBoxRΟΜFiles.Height = CheckBoxProtectROMsList.Top + 1
+            GroupBoxROMFiles.Height = CheckBoxProtectROMsList.Top + 1
         End If
 
     End Sub
@@ -333,17 +333,17 @@ Partial Public Class Form1
     ''' Window height without the ROM files box. Each later box adds its height minus the 7-pixel
     ''' overlap, the progress bar adds 6 and the button row adds 7.
     ''' </summary>
-    Private Function CalculateTotalHeightButGroupBoxRΟΜFiles() As Integer
+    Private Function CalculateTotalHeightButGroupBoxROMFiles() As Integer
 
         BorderThickness = GetSystemMetrics(32)
-        Return 0 + BorderThickness * 2 + CalculateTitlebarHeight() + (GroupBoxSettings.Top + GroupBoxSettings.Height) + (GroupBoxUnifiedRΟΜ.Height - 7) + (GroupBoxZIPFile.Height - 7) + (GroupBoxExternalCommand.Height - 7) + (ProgressBar1.Height + 6) + (ButtonJoinROMFiles.Height + 7) + StatusStrip1.Height
+        Return 0 + BorderThickness * 2 + CalculateTitlebarHeight() + (GroupBoxSettings.Top + GroupBoxSettings.Height) + (GroupBoxUnifiedROM.Height - 7) + (GroupBoxZIPFile.Height - 7) + (GroupBoxExternalCommand.Height - 7) + (ProgressBar1.Height + 6) + (ButtonJoinROMFiles.Height + 7) + StatusStrip1.Height
 
     End Function
 
-    Private Function CalculateTotalHeightButGroupBoxRΟΜFilesAndTitlebar() As Integer
+    Private Function CalculateTotalHeightButGroupBoxROMFilesAndTitlebar() As Integer
 
         BorderThickness = GetSystemMetrics(32)
-        Return 0 + BorderThickness * 2 + (GroupBoxSettings.Top + GroupBoxSettings.Height) + (GroupBoxUnifiedRΟΜ.Height - 7) + (GroupBoxZIPFile.Height - 7) + (GroupBoxExternalCommand.Height - 7) + (ProgressBar1.Height + 6) + (ButtonJoinROMFiles.Height + 7) + StatusStrip1.Height
+        Return 0 + BorderThickness * 2 + (GroupBoxSettings.Top + GroupBoxSettings.Height) + (GroupBoxUnifiedROM.Height - 7) + (GroupBoxZIPFile.Height - 7) + (GroupBoxExternalCommand.Height - 7) + (ProgressBar1.Height + 6) + (ButtonJoinROMFiles.Height + 7) + StatusStrip1.Height
 
     End Function
 
@@ -354,8 +354,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Function CalculateTitlebarHeight() As Integer
 
-        ' CalculateTitlebarHeight value + GroupBoxRΟΜFiles.Height = Form1.Height - CalculateTotalHeightButGroupBoxRΟΜFilesAndTitlebar
-        Return Me.Height - CalculateTotalHeightButGroupBoxRΟΜFilesAndTitlebar() - GroupBoxRΟΜFiles.Height
+        ' CalculateTitlebarHeight value + GroupBoxROMFiles.Height = Form1.Height - CalculateTotalHeightButGroupBoxROMFilesAndTitlebar
+        Return Me.Height - CalculateTotalHeightButGroupBoxROMFilesAndTitlebar() - GroupBoxROMFiles.Height
 
     End Function
 
@@ -364,21 +364,21 @@ Partial Public Class Form1
     ''' are counted. It assumes the window starts at the top of the screen. Example: 1080 - 40 - 600
     ''' = 440. The taskbar height is read fresh here rather than taken from TaskbarHeight.
     ''' </summary>
-    Private Function GroupBoxRΟΜFilesMaximumHeight() As Integer
+    Private Function GroupBoxROMFilesMaximumHeight() As Integer
 
-        ' End of GroupBoxRΟΜFiles.Height = Taskbar.Top
-        Return My.Computer.Screen.Bounds.Size.Height - GetTaskbarHeight() - CalculateTotalHeightButGroupBoxRΟΜFiles()
+        ' End of GroupBoxROMFiles.Height = Taskbar.Top
+        Return My.Computer.Screen.Bounds.Size.Height - GetTaskbarHeight() - CalculateTotalHeightButGroupBoxROMFiles()
 
     End Function
 
     ''' <summary>
-    ''' The two GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight terms cancel. The result is
+    ''' The two GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight terms cancel. The result is
     ''' the box maximum minus the grid's top minus 2. Example: 440 - 20 - 2 = 418.
     ''' </summary>
     Private Function DataGridViewROMsListMaximumHeight() As Integer
 
-        ' End of DataGridViewROMsList.Height = GroupBoxRΟΜFiles.Height - GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight - DataGridViewROMsList.Top + GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight - 2
-        Return GroupBoxRΟΜFilesMaximumHeight() - GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight - DataGridViewROMsList.Top + GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight - 2
+        ' End of DataGridViewROMsList.Height = GroupBoxROMFiles.Height - GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight - DataGridViewROMsList.Top + GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight - 2
+        Return GroupBoxROMFilesMaximumHeight() - GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight - DataGridViewROMsList.Top + GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight - 2
 
     End Function
 
@@ -398,7 +398,7 @@ Partial Public Class Form1
 
     Private Function DataGridViewROMsListHeight() As Integer
 
-        ' End of DataGridViewROMsList.Height = GroupBoxRΟΜFiles.Height - GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight - DataGridViewROMsList.Top + GroupBoxRΟΜFilesHeightMinusDataGridViewROMsListHeight - 2
+        ' End of DataGridViewROMsList.Height = GroupBoxROMFiles.Height - GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight - DataGridViewROMsList.Top + GroupBoxROMFilesHeightMinusDataGridViewROMsListHeight - 2
         If PictureBoxROMFilesMinus.Visible Then
             Dim MaximumHeight As Integer = DataGridViewROMsListMaximumHeight()
             Dim NormalHeight As Integer = DataGridViewROMsListNormalHeight()
@@ -411,7 +411,7 @@ Partial Public Class Form1
             End If
         Else
             ' Collapsed height, the same as the box's collapsed height in
-            ' FixGroupBoxRΟΜFilesHeight.
+            ' FixGroupBoxROMFilesHeight.
             Return CheckBoxProtectROMsList.Top + 1
         End If
 

@@ -111,7 +111,7 @@ Partial Public Class Form1
             'Set ROMs datagrid height
             DataGridViewROMsList.Height = DataGridViewROMsListHeight()
 
-            DisabledButtonsTextGroupBoxRΟΜFiles()
+            DisabledButtonsTextGroupBoxROMFiles()
             DisabledButtonsInForm()
 
         End If
@@ -226,7 +226,7 @@ Partial Public Class Form1
         UnifiedROMNewAction()
 
         'Disable visible buttons based on visibility or enabled property of invisible ones in Group Box: "ΕΝΙΑΙΟ ROM"
-        DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+        DisabledButtonsTextGroupBoxUnifiedROM()
         DisabledButtonsInForm()
 
     End Sub

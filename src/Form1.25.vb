@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' Every pass starts from the fixed Left of 405 rather than the previous result, so repeated
     ''' calls do not drift.
     ''' </summary>
-    Private Sub ΑdjustSettingsLabels()
+    Private Sub AdjustSettingsLabels()
         Me.SuspendLayout()
 
         'Ensure minimum initial space between the checkboxes of the right column and the descriptions of the left column
@@ -95,20 +95,20 @@ Partial Public Class Form1
         LabelJoinButtons123.Width = LabelAskBeforeOverwritingROMFiles.Width
 
         'After the labels are adjusted respectively, their font sizes are reduced to fit if their text exceeds their width
-        ΑdjustFontSize(LabelAlwaysOnTop)
-        ΑdjustFontSize(LabelShowTooltips)
-        ΑdjustFontSize(LabelShowButtonInformation)
-        ΑdjustFontSize(LabelIncludeColorsInTMFSFiles)
-        ΑdjustFontSize(LabelLoadSettingsAtStartup)
-        ΑdjustFontSize(LabelLoadMostRecentFileSelectionsFileAtStartup)
-        ΑdjustFontSize(LabelShowTipsAndTricksAtStartup)
-        ΑdjustFontSize(LabelAskBeforeOverwritingROMFiles)
-        ΑdjustFontSize(LabelAskBeforeOverwritingUnifiedROMFile)
-        ΑdjustFontSize(LabelAskBeforeOverwritingZIPFile)
-        ΑdjustFontSize(LabelAskBeforeOverwritingFileSelectionsFiles)
-        ΑdjustFontSize(LabelJoinButtons12)
-        ΑdjustFontSize(LabelJoinButtons23)
-        ΑdjustFontSize(LabelJoinButtons123)
+        AdjustFontSize(LabelAlwaysOnTop)
+        AdjustFontSize(LabelShowTooltips)
+        AdjustFontSize(LabelShowButtonInformation)
+        AdjustFontSize(LabelIncludeColorsInTMFSFiles)
+        AdjustFontSize(LabelLoadSettingsAtStartup)
+        AdjustFontSize(LabelLoadMostRecentFileSelectionsFileAtStartup)
+        AdjustFontSize(LabelShowTipsAndTricksAtStartup)
+        AdjustFontSize(LabelAskBeforeOverwritingROMFiles)
+        AdjustFontSize(LabelAskBeforeOverwritingUnifiedROMFile)
+        AdjustFontSize(LabelAskBeforeOverwritingZIPFile)
+        AdjustFontSize(LabelAskBeforeOverwritingFileSelectionsFiles)
+        AdjustFontSize(LabelJoinButtons12)
+        AdjustFontSize(LabelJoinButtons23)
+        AdjustFontSize(LabelJoinButtons123)
 
         'Adjust again the position of the checkboxes depending on the free space between the controls and the edges of the group box
         'Find each control with its text width and store each one in the corresponding array
@@ -147,7 +147,7 @@ Partial Public Class Form1
     Private Sub ControlInformation_TextChanged(sender As Object, e As EventArgs) Handles ControlInformation.TextChanged
         'Call a sub procedure to adjust the font size of the controls above the status strip in runtime
         'Do not remove this sub procedure
-        ΑdjustFontSize(ControlInformation)
+        AdjustFontSize(ControlInformation)
     End Sub
     ''' <summary>
     ''' ControlName and TextLength are Object, so Width, Font and Text are late bound. A Label or a
@@ -155,7 +155,7 @@ Partial Public Class Form1
     ''' A TextLength of 0 means the control's own width is used, so a width of zero itself can't be
     ''' requested.
     ''' </summary>
-    Private Sub ΑdjustFontSize(ControlName As Object, Optional TextLength As Object = 0)
+    Private Sub AdjustFontSize(ControlName As Object, Optional TextLength As Object = 0)
         'This procedure searches until the text fits inside the label and its width
         'by sequentially reducing the size from the default size of the font of the Status strip
         'When a font for label's text is found, the search stops

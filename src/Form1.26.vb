@@ -146,7 +146,7 @@ Partial Public Class Form1
             EnableDisableUpDownButtons()
             CheckBoxROMsListGrid.Enabled = True
         End If
-        DisabledButtonsTextGroupBoxRΟΜFiles()
+        DisabledButtonsTextGroupBoxROMFiles()
     End Sub
 
     Private Sub CheckBoxUnifiedROMLock_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxUnifiedROMLock.CheckedChanged
@@ -166,7 +166,7 @@ Partial Public Class Form1
             ButtonUnifiedROMBackColor.Enabled = True
             ButtonUnifiedROMFontColor.Enabled = True
         End If
-        DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+        DisabledButtonsTextGroupBoxUnifiedROM()
     End Sub
 
     Private Sub CheckBoxZIPFileLock_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxZIPFileLock.CheckedChanged
@@ -192,7 +192,7 @@ Partial Public Class Form1
     Private Sub ButtonClearROMsList_Click(sender As Object, e As EventArgs) Handles ButtonClearROMsList.Click
         ClearDataGridViewROMsList()
         If ROMsListNewActionFlag = False Then ROMsListNewAction()
-        DisabledButtonsTextGroupBoxRΟΜFiles()
+        DisabledButtonsTextGroupBoxROMFiles()
         DisabledButtonsInForm()
     End Sub
 
@@ -201,7 +201,7 @@ Partial Public Class Form1
         LabelUnifiedROMSizeBytes.Text = ""
         LabelUnifiedROMPath.Text = ""
         UnifiedROMNewAction()
-        DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+        DisabledButtonsTextGroupBoxUnifiedROM()
         DisabledButtonsInForm()
     End Sub
 
@@ -392,7 +392,7 @@ Partial Public Class Form1
     ''' Long names and paths are fitted into their labels, as the information bar's text is.
     ''' </summary>
     Private Sub SelectionLabels_TextChanged(sender As Object, e As EventArgs) Handles LabelUnifiedROMFilename.TextChanged, LabelUnifiedROMPath.TextChanged, LabelZIPFileFilename.TextChanged, LabelZIPFilePath.TextChanged
-        ΑdjustFontSize(sender)
+        AdjustFontSize(sender)
     End Sub
 
 End Class

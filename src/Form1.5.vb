@@ -387,6 +387,6 @@ Partial Public Class Form1
         '
         'Checkboxes' labels
         '
-        ΑdjustSettingsLabels()
+        AdjustSettingsLabels()
     End Sub
 End Class

@@ -349,6 +349,6 @@ Partial Public Class Form1
             ' later calls skip this block.
             AppendToConsole("Selected language is English", "White", False)
         End If
-        ΑdjustSettingsLabels()
+        AdjustSettingsLabels()
     End Sub
 End Class

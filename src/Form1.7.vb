@@ -428,8 +428,8 @@ Partial Public Class Form1
 
         '*****************************************************************************************************
         'Here we will disable all buttons with default texts at startup, since their default texts are changed.
-        DisabledButtonsTextGroupBoxRΟΜFiles()
-        DisabledButtonsTextGroupBoxUnifiedRΟΜ()
+        DisabledButtonsTextGroupBoxROMFiles()
+        DisabledButtonsTextGroupBoxUnifiedROM()
         DisabledButtonsTextGroupBoxZIPFile()
         DisabledButtonsTextGroupBoxExternalCommand()
         DisabledButtonsInForm()
@@ -466,7 +466,7 @@ Partial Public Class Form1
             ' Language is switched only when it differs from CustomLanguage. Calling this method
             ' again while the custom language is already active therefore neither reassigns it nor
             ' prints the console message a second time. The switch must stay before
-            ' ΑdjustSettingsLabels below, so that the rebuild sees the new value.
+            ' AdjustSettingsLabels below, so that the rebuild sees the new value.
             Language = CustomLanguage
             ' The console shows the "SelectedLanguageIs" text with the custom language name in
             ' place of the "<0000>" placeholder.
@@ -476,7 +476,7 @@ Partial Public Class Form1
 
         '*****************************************************************************************************
         'Rebuild the labels for the new language variable (the custom language):
-        ΑdjustSettingsLabels()
+        AdjustSettingsLabels()
 
     End Sub
 

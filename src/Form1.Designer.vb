@@ -13,7 +13,7 @@ Partial Class Form1
         Me.PictureBoxTileMixerLogo = New System.Windows.Forms.PictureBox
         Me.TextBoxConsole = New System.Windows.Forms.TextBox
         Me.PictureBoxTorreLorLogo = New System.Windows.Forms.PictureBox
-        Me.GroupBoxRΟΜFiles = New System.Windows.Forms.GroupBox
+        Me.GroupBoxROMFiles = New System.Windows.Forms.GroupBox
         Me.PictureBoxROMFilesPlus = New System.Windows.Forms.PictureBox
         Me.PictureBoxROMFilesMinus = New System.Windows.Forms.PictureBox
         Me.DataGridViewROMsList = New System.Windows.Forms.DataGridView
@@ -35,7 +35,7 @@ Partial Class Form1
         Me.ButtonClearROMsList = New System.Windows.Forms.Button
         Me.ButtonSelectROMFiles = New System.Windows.Forms.Button
         Me.CheckBoxProtectROMsList = New System.Windows.Forms.CheckBox
-        Me.GroupBoxUnifiedRΟΜ = New System.Windows.Forms.GroupBox
+        Me.GroupBoxUnifiedROM = New System.Windows.Forms.GroupBox
         Me.PictureBoxUnifiedROMPlus = New System.Windows.Forms.PictureBox
         Me.PictureBoxUnifiedROMMinus = New System.Windows.Forms.PictureBox
         Me.LabelUnifiedROMPath = New System.Windows.Forms.Label
@@ -222,11 +222,11 @@ Partial Class Form1
         Me.Button123 = New System.Windows.Forms.Button
         CType(Me.PictureBoxTileMixerLogo, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxTorreLorLogo, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBoxRΟΜFiles.SuspendLayout()
+        Me.GroupBoxROMFiles.SuspendLayout()
         CType(Me.PictureBoxROMFilesPlus, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxROMFilesMinus, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataGridViewROMsList, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBoxUnifiedRΟΜ.SuspendLayout()
+        Me.GroupBoxUnifiedROM.SuspendLayout()
         CType(Me.PictureBoxUnifiedROMPlus, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxUnifiedROMMinus, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBoxZIPFile.SuspendLayout()
@@ -279,31 +279,31 @@ Partial Class Form1
         Me.PictureBoxTorreLorLogo.TabIndex = 2
         Me.PictureBoxTorreLorLogo.TabStop = False
         '
-        'GroupBoxRΟΜFiles
+        'GroupBoxROMFiles
         '
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.PictureBoxROMFilesPlus)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.PictureBoxROMFilesMinus)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.DataGridViewROMsList)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.LabelROMFiles)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.CheckBoxROMsListGrid)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListMoveRowsDown)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListMoveRowsUp)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListSwitchRows)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListDeleteRow)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListFontColor)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListBackColor)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListCMD)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListExplorer)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListRedo)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonROMsListUndo)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonClearROMsList)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.ButtonSelectROMFiles)
-        Me.GroupBoxRΟΜFiles.Controls.Add(Me.CheckBoxProtectROMsList)
-        Me.GroupBoxRΟΜFiles.Location = New System.Drawing.Point(8, 453)
-        Me.GroupBoxRΟΜFiles.Name = "GroupBoxRΟΜFiles"
-        Me.GroupBoxRΟΜFiles.Size = New System.Drawing.Size(800, 147)
-        Me.GroupBoxRΟΜFiles.TabIndex = 2
-        Me.GroupBoxRΟΜFiles.TabStop = False
+        Me.GroupBoxROMFiles.Controls.Add(Me.PictureBoxROMFilesPlus)
+        Me.GroupBoxROMFiles.Controls.Add(Me.PictureBoxROMFilesMinus)
+        Me.GroupBoxROMFiles.Controls.Add(Me.DataGridViewROMsList)
+        Me.GroupBoxROMFiles.Controls.Add(Me.LabelROMFiles)
+        Me.GroupBoxROMFiles.Controls.Add(Me.CheckBoxROMsListGrid)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListMoveRowsDown)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListMoveRowsUp)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListSwitchRows)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListDeleteRow)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListFontColor)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListBackColor)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListCMD)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListExplorer)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListRedo)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonROMsListUndo)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonClearROMsList)
+        Me.GroupBoxROMFiles.Controls.Add(Me.ButtonSelectROMFiles)
+        Me.GroupBoxROMFiles.Controls.Add(Me.CheckBoxProtectROMsList)
+        Me.GroupBoxROMFiles.Location = New System.Drawing.Point(8, 453)
+        Me.GroupBoxROMFiles.Name = "GroupBoxROMFiles"
+        Me.GroupBoxROMFiles.Size = New System.Drawing.Size(800, 147)
+        Me.GroupBoxROMFiles.TabIndex = 2
+        Me.GroupBoxROMFiles.TabStop = False
         '
         'PictureBoxROMFilesPlus
         '
@@ -545,28 +545,28 @@ Partial Class Form1
         Me.CheckBoxProtectROMsList.TabIndex = 1
         Me.CheckBoxProtectROMsList.UseVisualStyleBackColor = True
         '
-        'GroupBoxUnifiedRΟΜ
+        'GroupBoxUnifiedROM
         '
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.PictureBoxUnifiedROMPlus)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.PictureBoxUnifiedROMMinus)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.LabelUnifiedROMPath)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.LabelUnifiedROMSizeBytes)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.LabelUnifiedROMFilename)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.LabelUnifiedROM)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMFontColor)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMBackColor)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMCMD)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMExplorer)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMRedo)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMUndo)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMClear)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.ButtonUnifiedROMSelect)
-        Me.GroupBoxUnifiedRΟΜ.Controls.Add(Me.CheckBoxUnifiedROMLock)
-        Me.GroupBoxUnifiedRΟΜ.Location = New System.Drawing.Point(8, 593)
-        Me.GroupBoxUnifiedRΟΜ.Name = "GroupBoxUnifiedRΟΜ"
-        Me.GroupBoxUnifiedRΟΜ.Size = New System.Drawing.Size(800, 76)
-        Me.GroupBoxUnifiedRΟΜ.TabIndex = 3
-        Me.GroupBoxUnifiedRΟΜ.TabStop = False
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.PictureBoxUnifiedROMPlus)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.PictureBoxUnifiedROMMinus)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.LabelUnifiedROMPath)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.LabelUnifiedROMSizeBytes)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.LabelUnifiedROMFilename)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.LabelUnifiedROM)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMFontColor)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMBackColor)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMCMD)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMExplorer)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMRedo)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMUndo)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMClear)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.ButtonUnifiedROMSelect)
+        Me.GroupBoxUnifiedROM.Controls.Add(Me.CheckBoxUnifiedROMLock)
+        Me.GroupBoxUnifiedROM.Location = New System.Drawing.Point(8, 593)
+        Me.GroupBoxUnifiedROM.Name = "GroupBoxUnifiedROM"
+        Me.GroupBoxUnifiedROM.Size = New System.Drawing.Size(800, 76)
+        Me.GroupBoxUnifiedROM.TabIndex = 3
+        Me.GroupBoxUnifiedROM.TabStop = False
         '
         'PictureBoxUnifiedROMPlus
         '
@@ -2283,8 +2283,8 @@ Partial Class Form1
         Me.Controls.Add(Me.GroupBoxSettings)
         Me.Controls.Add(Me.GroupBoxLanguage)
         Me.Controls.Add(Me.StatusStrip1)
-        Me.Controls.Add(Me.GroupBoxRΟΜFiles)
-        Me.Controls.Add(Me.GroupBoxUnifiedRΟΜ)
+        Me.Controls.Add(Me.GroupBoxROMFiles)
+        Me.Controls.Add(Me.GroupBoxUnifiedROM)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.GroupBoxZIPFile)
         Me.Controls.Add(Me.PictureBoxTorreLorLogo)
@@ -2316,13 +2316,13 @@ Partial Class Form1
         Me.Text = "Tile mixer"
         CType(Me.PictureBoxTileMixerLogo, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxTorreLorLogo, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBoxRΟΜFiles.ResumeLayout(False)
-        Me.GroupBoxRΟΜFiles.PerformLayout()
+        Me.GroupBoxROMFiles.ResumeLayout(False)
+        Me.GroupBoxROMFiles.PerformLayout()
         CType(Me.PictureBoxROMFilesPlus, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxROMFilesMinus, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataGridViewROMsList, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBoxUnifiedRΟΜ.ResumeLayout(False)
-        Me.GroupBoxUnifiedRΟΜ.PerformLayout()
+        Me.GroupBoxUnifiedROM.ResumeLayout(False)
+        Me.GroupBoxUnifiedROM.PerformLayout()
         CType(Me.PictureBoxUnifiedROMPlus, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxUnifiedROMMinus, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBoxZIPFile.ResumeLayout(False)

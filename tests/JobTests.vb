@@ -94,7 +94,7 @@ Public Class JobTests
         Reset()
         Dim Text As String = Ui(Function(f)
                                     Cursor.Position = f.ButtonClearROMsList.PointToScreen(New Point(f.ButtonClearROMsList.Width \ 2, f.ButtonClearROMsList.Height \ 2))
-                                    Calls(f, "GroupBoxRΟΜFiles_MouseMove", f.GroupBoxRΟΜFiles, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
+                                    Calls(f, "GroupBoxROMFiles_MouseMove", f.GroupBoxROMFiles, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
                                     Return f.ControlInformation.Text
                                 End Function)
         Assert.Equal("The button is disabled because the ROM files list is already empty.", Text)
