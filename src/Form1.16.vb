@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub LabelUnifiedROMSizeBytes_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelUnifiedROMSizeBytes.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(LabelUnifiedROMSizeBytes.Tag)
+        ControlInformation.Text = LabelUnifiedROMSizeBytes.Tag
     End Sub
 
     ''' <summary>
@@ -21,7 +21,7 @@ Partial Public Class Form1
 
     Private Sub LabelUnifiedROMPath_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelUnifiedROMPath.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(LabelUnifiedROMPath.Tag)
+        ControlInformation.Text = LabelUnifiedROMPath.Tag
     End Sub
 
     Private Sub LabelUnifiedROMPath_MouseLeave(sender As Object, e As EventArgs) Handles LabelUnifiedROMPath.MouseLeave
@@ -92,7 +92,7 @@ Partial Public Class Form1
 
     Private Sub PictureBoxZIPFileMinus_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBoxZIPFileMinus.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(PictureBoxZIPFileMinus.Tag)
+        ControlInformation.Text = PictureBoxZIPFileMinus.Tag
     End Sub
 
     Private Sub PictureBoxZIPFileMinus_MouseLeave(sender As Object, e As EventArgs) Handles PictureBoxZIPFileMinus.MouseLeave
@@ -101,7 +101,7 @@ Partial Public Class Form1
 
     Private Sub PictureBoxZIPFilePlus_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBoxZIPFilePlus.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(PictureBoxZIPFilePlus.Tag)
+        ControlInformation.Text = PictureBoxZIPFilePlus.Tag
     End Sub
 
     Private Sub PictureBoxZIPFilePlus_MouseLeave(sender As Object, e As EventArgs) Handles PictureBoxZIPFilePlus.MouseLeave
@@ -110,7 +110,7 @@ Partial Public Class Form1
 
     Private Sub LabelZIPFile_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelZIPFile.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(LabelZIPFile.Tag)
+        ControlInformation.Text = LabelZIPFile.Tag
     End Sub
 
     Private Sub LabelZIPFile_MouseLeave(sender As Object, e As EventArgs) Handles LabelZIPFile.MouseLeave
@@ -123,7 +123,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CheckBoxZIPFileLock_MouseMove(sender As Object, e As MouseEventArgs) Handles CheckBoxZIPFileLock.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(CheckBoxZIPFileLock.Tag)
+        ControlInformation.Text = CheckBoxZIPFileLock.Tag
     End Sub
 
     Private Sub CheckBoxZIPFileLock_MouseLeave(sender As Object, e As EventArgs) Handles CheckBoxZIPFileLock.MouseLeave
@@ -132,7 +132,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileSelect_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileSelect.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileSelect.Tag)
+        ControlInformation.Text = ButtonZIPFileSelect.Tag
     End Sub
 
     Private Sub ButtonZIPFileSelect_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileSelect.MouseLeave
@@ -141,7 +141,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileClear_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileClear.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileClear.Tag)
+        ControlInformation.Text = ButtonZIPFileClear.Tag
     End Sub
 
     Private Sub ButtonZIPFileClear_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileClear.MouseLeave
@@ -150,7 +150,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileUndo_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileUndo.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileUndo.Tag)
+        ControlInformation.Text = ButtonZIPFileUndo.Tag
     End Sub
 
     Private Sub ButtonZIPFileUndo_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileUndo.MouseLeave
@@ -159,7 +159,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileRedo_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileRedo.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileRedo.Tag)
+        ControlInformation.Text = ButtonZIPFileRedo.Tag
     End Sub
 
     Private Sub ButtonZIPFileRedo_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileRedo.MouseLeave
@@ -168,7 +168,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileExplorer_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileExplorer.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileExplorer.Tag)
+        ControlInformation.Text = ButtonZIPFileExplorer.Tag
     End Sub
 
     Private Sub ButtonZIPFileExplorer_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileExplorer.MouseLeave
@@ -177,7 +177,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileCMD_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileCMD.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileCMD.Tag)
+        ControlInformation.Text = ButtonZIPFileCMD.Tag
     End Sub
 
     Private Sub ButtonZIPFileCMD_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileCMD.MouseLeave
@@ -186,7 +186,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileBackColor_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileBackColor.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileBackColor.Tag)
+        ControlInformation.Text = ButtonZIPFileBackColor.Tag
     End Sub
 
     Private Sub ButtonZIPFileBackColor_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileBackColor.MouseLeave
@@ -195,7 +195,7 @@ Partial Public Class Form1
 
     Private Sub ButtonZIPFileFontColor_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonZIPFileFontColor.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonZIPFileFontColor.Tag)
+        ControlInformation.Text = ButtonZIPFileFontColor.Tag
     End Sub
 
     Private Sub ButtonZIPFileFontColor_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZIPFileFontColor.MouseLeave
@@ -204,7 +204,7 @@ Partial Public Class Form1
 
     Private Sub LabelZIPFileFilename_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelZIPFileFilename.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(LabelZIPFileFilename.Tag)
+        ControlInformation.Text = LabelZIPFileFilename.Tag
     End Sub
 
     Private Sub LabelZIPFileFilename_MouseLeave(sender As Object, e As EventArgs) Handles LabelZIPFileFilename.MouseLeave
@@ -213,7 +213,7 @@ Partial Public Class Form1
 
     Private Sub LabelZIPFileSizeBytes_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelZIPFileSizeBytes.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(LabelZIPFileSizeBytes.Tag)
+        ControlInformation.Text = LabelZIPFileSizeBytes.Tag
     End Sub
 
     Private Sub LabelZIPFileSizeBytes_MouseLeave(sender As Object, e As EventArgs) Handles LabelZIPFileSizeBytes.MouseLeave
@@ -222,7 +222,7 @@ Partial Public Class Form1
 
     Private Sub LabelZIPFilePath_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelZIPFilePath.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(LabelZIPFilePath.Tag)
+        ControlInformation.Text = LabelZIPFilePath.Tag
     End Sub
 
     Private Sub LabelZIPFilePath_MouseLeave(sender As Object, e As EventArgs) Handles LabelZIPFilePath.MouseLeave
@@ -270,7 +270,7 @@ Partial Public Class Form1
 
     Private Sub PictureBoxExternalCommandMinus_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBoxExternalCommandMinus.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(PictureBoxExternalCommandMinus.Tag)
+        ControlInformation.Text = PictureBoxExternalCommandMinus.Tag
     End Sub
 
     Private Sub PictureBoxExternalCommandMinus_MouseLeave(sender As Object, e As EventArgs) Handles PictureBoxExternalCommandMinus.MouseLeave
@@ -279,7 +279,7 @@ Partial Public Class Form1
 
     Private Sub PictureBoxExternalCommandPlus_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBoxExternalCommandPlus.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(PictureBoxExternalCommandPlus.Tag)
+        ControlInformation.Text = PictureBoxExternalCommandPlus.Tag
     End Sub
 
     Private Sub PictureBoxExternalCommandPlus_MouseLeave(sender As Object, e As EventArgs) Handles PictureBoxExternalCommandPlus.MouseLeave
@@ -288,7 +288,7 @@ Partial Public Class Form1
 
     Private Sub LabelExternalCommand_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelExternalCommand.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(LabelExternalCommand.Tag)
+        ControlInformation.Text = LabelExternalCommand.Tag
     End Sub
 
     Private Sub LabelExternalCommand_MouseLeave(sender As Object, e As EventArgs) Handles LabelExternalCommand.MouseLeave
@@ -301,7 +301,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CheckBoxExternalCommandLock_MouseMove(sender As Object, e As MouseEventArgs) Handles CheckBoxExternalCommandLock.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(CheckBoxExternalCommandLock.Tag)
+        ControlInformation.Text = CheckBoxExternalCommandLock.Tag
     End Sub
 
     Private Sub CheckBoxExternalCommandLock_MouseLeave(sender As Object, e As EventArgs) Handles CheckBoxExternalCommandLock.MouseLeave
@@ -310,7 +310,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandSelectPath_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandSelectPath.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandSelectPath.Tag)
+        ControlInformation.Text = ButtonExternalCommandSelectPath.Tag
     End Sub
 
     Private Sub ButtonExternalCommandSelectPath_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandSelectPath.MouseLeave
@@ -319,7 +319,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandClear_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandClear.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandClear.Tag)
+        ControlInformation.Text = ButtonExternalCommandClear.Tag
     End Sub
 
     Private Sub ButtonExternalCommandClear_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandClear.MouseLeave
@@ -328,7 +328,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandUndo_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandUndo.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandUndo.Tag)
+        ControlInformation.Text = ButtonExternalCommandUndo.Tag
     End Sub
 
     Private Sub ButtonExternalCommandUndo_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandUndo.MouseLeave
@@ -337,7 +337,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandRedo_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandRedo.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandRedo.Tag)
+        ControlInformation.Text = ButtonExternalCommandRedo.Tag
     End Sub
 
     Private Sub ButtonExternalCommandRedo_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandRedo.MouseLeave
@@ -346,7 +346,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandExplorer_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandExplorer.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandExplorer.Tag)
+        ControlInformation.Text = ButtonExternalCommandExplorer.Tag
     End Sub
 
     Private Sub ButtonExternalCommandExplorer_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandExplorer.MouseLeave
@@ -355,7 +355,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandCMD_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandCMD.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandCMD.Tag)
+        ControlInformation.Text = ButtonExternalCommandCMD.Tag
     End Sub
 
     Private Sub ButtonExternalCommandCMD_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandCMD.MouseLeave
@@ -364,7 +364,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandBackColor_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandBackColor.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandBackColor.Tag)
+        ControlInformation.Text = ButtonExternalCommandBackColor.Tag
     End Sub
 
     Private Sub ButtonExternalCommandBackColor_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandBackColor.MouseLeave
@@ -373,7 +373,7 @@ Partial Public Class Form1
 
     Private Sub ButtonExternalCommandFontColor_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonExternalCommandFontColor.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonExternalCommandFontColor.Tag)
+        ControlInformation.Text = ButtonExternalCommandFontColor.Tag
     End Sub
 
     Private Sub ButtonExternalCommandFontColor_MouseLeave(sender As Object, e As EventArgs) Handles ButtonExternalCommandFontColor.MouseLeave
@@ -382,7 +382,7 @@ Partial Public Class Form1
 
     Private Sub TextBoxExternalCommand_MouseMove(sender As Object, e As MouseEventArgs) Handles TextBoxExternalCommand.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(TextBoxExternalCommand.Tag)
+        ControlInformation.Text = TextBoxExternalCommand.Tag
     End Sub
 
     Private Sub TextBoxExternalCommand_MouseLeave(sender As Object, e As EventArgs) Handles TextBoxExternalCommand.MouseLeave
@@ -395,7 +395,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub LabelExternalCommand2_MouseMove(sender As Object, e As MouseEventArgs) Handles LabelExternalCommand2.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(TextBoxExternalCommand.Tag)
+        ControlInformation.Text = TextBoxExternalCommand.Tag
     End Sub
 
     Private Sub LabelExternalCommand2_MouseLeave(sender As Object, e As EventArgs) Handles LabelExternalCommand2.MouseLeave
@@ -444,7 +444,7 @@ Partial Public Class Form1
 
     Private Sub RadioButtonGreek_MouseMove(sender As Object, e As MouseEventArgs) Handles RadioButtonGreek.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(RadioButtonGreek.Tag)
+        ControlInformation.Text = RadioButtonGreek.Tag
     End Sub
 
     Private Sub RadioButtonGreek_MouseLeave(sender As Object, e As EventArgs) Handles RadioButtonGreek.MouseLeave
@@ -453,7 +453,7 @@ Partial Public Class Form1
 
     Private Sub RadioButtonEnglish_MouseMove(sender As Object, e As MouseEventArgs) Handles RadioButtonEnglish.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(RadioButtonEnglish.Tag)
+        ControlInformation.Text = RadioButtonEnglish.Tag
     End Sub
 
     Private Sub RadioButtonEnglish_MouseLeave(sender As Object, e As EventArgs) Handles RadioButtonEnglish.MouseLeave
@@ -462,7 +462,7 @@ Partial Public Class Form1
 
     Private Sub RadioButtonCustomLanguage_MouseMove(sender As Object, e As MouseEventArgs) Handles RadioButtonCustomLanguage.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(RadioButtonCustomLanguage.Tag)
+        ControlInformation.Text = RadioButtonCustomLanguage.Tag
     End Sub
 
     Private Sub RadioButtonCustomLanguage_MouseLeave(sender As Object, e As EventArgs) Handles RadioButtonCustomLanguage.MouseLeave
@@ -471,7 +471,7 @@ Partial Public Class Form1
 
     Private Sub ButtonAddCustomLanguage_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonAddCustomLanguage.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonAddCustomLanguage.Tag)
+        ControlInformation.Text = ButtonAddCustomLanguage.Tag
     End Sub
 
     Private Sub ButtonAddCustomLanguage_MouseLeave(sender As Object, e As EventArgs) Handles ButtonAddCustomLanguage.MouseLeave
@@ -484,7 +484,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ButtonRemoveCustomLanguage_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonRemoveCustomLanguage.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonRemoveCustomLanguage.Tag)
+        ControlInformation.Text = ButtonRemoveCustomLanguage.Tag
     End Sub
 
     Private Sub ButtonRemoveCustomLanguage_MouseLeave(sender As Object, e As EventArgs) Handles ButtonRemoveCustomLanguage.MouseLeave
@@ -493,7 +493,7 @@ Partial Public Class Form1
 
     Private Sub ButtonJoinROMFiles_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonJoinROMFiles.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonJoinROMFiles.Tag)
+        ControlInformation.Text = ButtonJoinROMFiles.Tag
     End Sub
 
     Private Sub ButtonJoinROMFiles_MouseLeave(sender As Object, e As EventArgs) Handles ButtonJoinROMFiles.MouseLeave
@@ -502,7 +502,7 @@ Partial Public Class Form1
 
     Private Sub ButtonSeparateROMFiles_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonSeparateROMFiles.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonSeparateROMFiles.Tag)
+        ControlInformation.Text = ButtonSeparateROMFiles.Tag
     End Sub
 
     Private Sub ButtonSeparateROMFiles_MouseLeave(sender As Object, e As EventArgs) Handles ButtonSeparateROMFiles.MouseLeave
@@ -511,7 +511,7 @@ Partial Public Class Form1
 
     Private Sub ButtonAddROMInZIPFile_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonAddROMInZIPFile.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonAddROMInZIPFile.Tag)
+        ControlInformation.Text = ButtonAddROMInZIPFile.Tag
     End Sub
 
     Private Sub ButtonAddROMInZIPFile_MouseLeave(sender As Object, e As EventArgs) Handles ButtonAddROMInZIPFile.MouseLeave
@@ -520,7 +520,7 @@ Partial Public Class Form1
 
     Private Sub ButtonRunExternalCommand_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonRunExternalCommand.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonRunExternalCommand.Tag)
+        ControlInformation.Text = ButtonRunExternalCommand.Tag
     End Sub
 
     Private Sub ButtonRunExternalCommand_MouseLeave(sender As Object, e As EventArgs) Handles ButtonRunExternalCommand.MouseLeave
@@ -529,7 +529,7 @@ Partial Public Class Form1
 
     Private Sub Button12_MouseMove(sender As Object, e As MouseEventArgs) Handles Button12.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(Button12.Tag)
+        ControlInformation.Text = Button12.Tag
     End Sub
 
     Private Sub Button12_MouseLeave(sender As Object, e As EventArgs) Handles Button12.MouseLeave
@@ -538,7 +538,7 @@ Partial Public Class Form1
 
     Private Sub Button23_MouseMove(sender As Object, e As MouseEventArgs) Handles Button23.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(Button23.Tag)
+        ControlInformation.Text = Button23.Tag
     End Sub
 
     Private Sub Button23_MouseLeave(sender As Object, e As EventArgs) Handles Button23.MouseLeave
@@ -547,7 +547,7 @@ Partial Public Class Form1
 
     Private Sub Button123_MouseMove(sender As Object, e As MouseEventArgs) Handles Button123.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(Button123.Tag)
+        ControlInformation.Text = Button123.Tag
     End Sub
 
     Private Sub Button123_MouseLeave(sender As Object, e As EventArgs) Handles Button123.MouseLeave
@@ -556,7 +556,7 @@ Partial Public Class Form1
 
     Private Sub ButtonOpenSettings_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonOpenSettings.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonOpenSettings.Tag)
+        ControlInformation.Text = ButtonOpenSettings.Tag
     End Sub
 
     Private Sub ButtonOpenSettings_MouseLeave(sender As Object, e As EventArgs) Handles ButtonOpenSettings.MouseLeave
@@ -565,7 +565,7 @@ Partial Public Class Form1
 
     Private Sub ButtonSaveSettings_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonSaveSettings.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonSaveSettings.Tag)
+        ControlInformation.Text = ButtonSaveSettings.Tag
     End Sub
 
     Private Sub ButtonSaveSettings_MouseLeave(sender As Object, e As EventArgs) Handles ButtonSaveSettings.MouseLeave
@@ -574,7 +574,7 @@ Partial Public Class Form1
 
     Private Sub ButtonLoadSettings_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonLoadSettings.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonLoadSettings.Tag)
+        ControlInformation.Text = ButtonLoadSettings.Tag
     End Sub
 
     Private Sub ButtonLoadSettings_MouseLeave(sender As Object, e As EventArgs) Handles ButtonLoadSettings.MouseLeave
@@ -583,7 +583,7 @@ Partial Public Class Form1
 
     Private Sub ButtonLoadDefaultSettings_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonLoadDefaultSettings.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonLoadDefaultSettings.Tag)
+        ControlInformation.Text = ButtonLoadDefaultSettings.Tag
     End Sub
 
     Private Sub ButtonLoadDefaultSettings_MouseLeave(sender As Object, e As EventArgs) Handles ButtonLoadDefaultSettings.MouseLeave
@@ -592,7 +592,7 @@ Partial Public Class Form1
 
     Private Sub ButtonTipsAndTricks_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonTipsAndTricks.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonTipsAndTricks.Tag)
+        ControlInformation.Text = ButtonTipsAndTricks.Tag
     End Sub
 
     Private Sub ButtonTipsAndTricks_MouseLeave(sender As Object, e As EventArgs) Handles ButtonTipsAndTricks.MouseLeave
@@ -601,7 +601,7 @@ Partial Public Class Form1
 
     Private Sub ButtonWhatsNew_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonWhatsNew.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonWhatsNew.Tag)
+        ControlInformation.Text = ButtonWhatsNew.Tag
     End Sub
 
     Private Sub ButtonWhatsNew_MouseLeave(sender As Object, e As EventArgs) Handles ButtonWhatsNew.MouseLeave
@@ -610,7 +610,7 @@ Partial Public Class Form1
 
     Private Sub ButtonAbout_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonAbout.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonAbout.Tag)
+        ControlInformation.Text = ButtonAbout.Tag
     End Sub
 
     Private Sub ButtonAbout_MouseLeave(sender As Object, e As EventArgs) Handles ButtonAbout.MouseLeave
@@ -619,7 +619,7 @@ Partial Public Class Form1
 
     Private Sub ButtonHelp_MouseMove(sender As Object, e As MouseEventArgs) Handles ButtonHelp.MouseMove
         ControlInformationNormalColor()
-        ControlInformation.Text = CStr(ButtonHelp.Tag)
+        ControlInformation.Text = ButtonHelp.Tag
     End Sub
 
     Private Sub ButtonHelp_MouseLeave(sender As Object, e As EventArgs) Handles ButtonHelp.MouseLeave

@@ -4,9 +4,9 @@ Partial Public Class Form1
     Private Function DisabledButtonZIPFileRedoText() As String
         ' A running action takes precedence over the language. While ActionFlag is above zero, the
         ' action's own text is returned, so the per-language texts below only show when no action
-        ' runs. CStr turns that result into the String this function returns.
+        ' runs.
         If ActionFlag > 0 Then
-            Return CStr(DisabledButtonTextForAction())
+            Return DisabledButtonTextForAction()
         ElseIf Language = "Greek" Then
             Return DisabledButtonZIPFileRedoGreek
         ElseIf Language = "English" Then
@@ -72,7 +72,7 @@ Partial Public Class Form1
     Private Function DisabledCheckBoxExternalCommandLockText() As String
         ' The lock checkbox text also yields to a running action before the language is checked.
         If ActionFlag > 0 Then
-            Return CStr(DisabledButtonTextForAction())
+            Return DisabledButtonTextForAction()
         ElseIf Language = "Greek" Then
             Return DisabledCheckBoxExternalCommandLockGreek
         ElseIf Language = "English" Then
@@ -85,7 +85,7 @@ Partial Public Class Form1
     Private Function DisabledButtonExternalCommandSelectPathText() As String
         ' The select path text yields to a running action before the language is checked.
         If ActionFlag > 0 Then
-            Return CStr(DisabledButtonTextForAction())
+            Return DisabledButtonTextForAction()
         ElseIf Language = "Greek" Then
             Return DisabledButtonExternalCommandSelectPathGreek
         ElseIf Language = "English" Then
@@ -98,7 +98,7 @@ Partial Public Class Form1
     Private Function DisabledButtonExternalCommandClearText() As String
         ' The clear text yields to a running action before the language is checked.
         If ActionFlag > 0 Then
-            Return CStr(DisabledButtonTextForAction())
+            Return DisabledButtonTextForAction()
         ElseIf Language = "Greek" Then
             Return DisabledButtonExternalCommandClearGreek
         ElseIf Language = "English" Then
@@ -111,7 +111,7 @@ Partial Public Class Form1
     Private Function DisabledButtonExternalCommandUndoText() As String
         ' The undo text yields to a running action before the language is checked.
         If ActionFlag > 0 Then
-            Return CStr(DisabledButtonTextForAction())
+            Return DisabledButtonTextForAction()
         ElseIf Language = "Greek" Then
             Return DisabledButtonExternalCommandUndoGreek
         ElseIf Language = "English" Then
@@ -124,7 +124,7 @@ Partial Public Class Form1
     Private Function DisabledButtonExternalCommandRedoText() As String
         ' The redo text yields to a running action before the language is checked.
         If ActionFlag > 0 Then
-            Return CStr(DisabledButtonTextForAction())
+            Return DisabledButtonTextForAction()
         ElseIf Language = "Greek" Then
             Return DisabledButtonExternalCommandRedoGreek
         ElseIf Language = "English" Then

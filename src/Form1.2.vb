@@ -229,7 +229,7 @@ Partial Public Class Form1
         End Try
 
         ' Append program information to the console
-        AppendToConsole(My.Application.Info.AssemblyName & " v." & Version & Chr(13) & Chr(10) & Copyright & " " & My.Application.Info.CompanyName & " (Nemo)", "", False)
+        AppendToConsole(My.Application.Info.AssemblyName & " v." & Version & vbCrLf & Copyright & " " & My.Application.Info.CompanyName & " (Nemo)", "", False)
 
         ' Set tooltips
         ToolTip1.SetToolTip(PictureBoxTileMixerLogo, My.Application.Info.AssemblyName & " v." & Version)

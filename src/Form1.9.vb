@@ -19,14 +19,13 @@ Partial Public Class Form1
 				If Language = "Greek" Then
 					' k is zero-based, so k + 1 gives the row's position for the message. For
 					' example, the first row (k = 0) is reported as 1.
-					AppendToConsole("Η διαδικασία δημιουργίας του αρχείου ZIP δεν μπορεί να ξεκινήσει καθώς το " & NumberInFull(CInt(CStr(k + 1))) & " αρχείο ROM (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") δεν υπάρχει.", "Red", False)
+					AppendToConsole("Η διαδικασία δημιουργίας του αρχείου ZIP δεν μπορεί να ξεκινήσει καθώς το " & NumberInFull(k + 1) & " αρχείο ROM (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") δεν υπάρχει.", "Red", False)
 				ElseIf Language = "English" Then
-					AppendToConsole("The ZIP file can't be created as the " & NumberInFull(CInt(CStr(k + 1))) & " ROM file (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") doesn't exist.", "Red", False)
+					AppendToConsole("The ZIP file can't be created as the " & NumberInFull(k + 1) & " ROM file (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") doesn't exist.", "Red", False)
 				Else
 					' In custom-language templates, <7777> stands for the row position and <6666>
-					' for the file name. A start of 1 and a count of -1 replace every occurrence,
-					' and the binary comparison is case-sensitive.
-					AppendToConsole(Replace(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick1"), "<7777>", NumberInFull(CInt(CStr(k + 1))), 1, -1, CompareMethod.Binary), "<6666>", DataGridViewROMsList.Rows(k).Cells(0).Value, 1, -1, CompareMethod.Binary), "Red", False)
+					' for the file name.
+					AppendToConsole(Replace(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick1"), "<7777>", NumberInFull(k + 1)), "<6666>", DataGridViewROMsList.Rows(k).Cells(0).Value), "Red", False)
 				End If
 				' Every abort path here clears NextActionFlag, which the chained buttons set to
 				' True before starting their first step.
@@ -41,11 +40,11 @@ Partial Public Class Form1
 			' a different length stops the whole step, and RefreshFileSizes runs before the abort.
 			If My.Computer.FileSystem.GetFileInfo(DataGridViewROMsList.Rows(k).Cells(2).Value & DataGridViewROMsList.Rows(k).Cells(0).Value).Length <> DataGridViewROMsList.Rows(k).Cells(1).Value Then
 				If Language = "Greek" Then
-					AppendToConsole("Η διαδικασία δημιουργίας του αρχείου ZIP δεν μπορεί να ξεκινήσει καθώς το " & NumberInFull(CInt(CStr(k + 1))) & " αρχείο ROM (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") έχει αλλάξει μέγεθος.", "Red", False)
+					AppendToConsole("Η διαδικασία δημιουργίας του αρχείου ZIP δεν μπορεί να ξεκινήσει καθώς το " & NumberInFull(k + 1) & " αρχείο ROM (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") έχει αλλάξει μέγεθος.", "Red", False)
 				ElseIf Language = "English" Then
-					AppendToConsole("The ZIP file can't be created as the size of the " & NumberInFull(CInt(CStr(k + 1))) & " ROM file (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") has changed.", "Red", False)
+					AppendToConsole("The ZIP file can't be created as the size of the " & NumberInFull(k + 1) & " ROM file (" & DataGridViewROMsList.Rows(k).Cells(0).Value & ") has changed.", "Red", False)
 				Else
-					AppendToConsole(Replace(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick2"), "<7777>", NumberInFull(CInt(CStr(k + 1))), 1, -1, CompareMethod.Binary), "<6666>", DataGridViewROMsList.Rows(k).Cells(0).Value, 1, -1, CompareMethod.Binary), "Red", False)
+					AppendToConsole(Replace(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick2"), "<7777>", NumberInFull(k + 1)), "<6666>", DataGridViewROMsList.Rows(k).Cells(0).Value), "Red", False)
 				End If
 				RefreshFileSizes()
 				NextActionFlag = False
@@ -61,7 +60,7 @@ Partial Public Class Form1
 			ElseIf Language = "English" Then
 				AppendToConsole("The ZIP file can't be created as the ZIP file (" & LabelZIPFileFilename.Text & ") is read-only.", "Red", False)
 			Else
-				AppendToConsole(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick3"), "<6666>", LabelZIPFileFilename.Text, 1, -1, CompareMethod.Binary), "Red", False)
+				AppendToConsole(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick3"), "<6666>", LabelZIPFileFilename.Text), "Red", False)
 			End If
 			NextActionFlag = False
 			Exit Sub
@@ -74,7 +73,7 @@ Partial Public Class Form1
 				ElseIf Language = "English" Then
 					AppendToConsole("The files can't be joined as the unified file (" & LabelZIPFileFilename.Text & ") is read-only.", "Red", False)
 				Else
-					AppendToConsole(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick4"), "<6666>", LabelZIPFileFilename.Text, 1, -1, CompareMethod.Binary), "Red", False)
+					AppendToConsole(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick4"), "<6666>", LabelZIPFileFilename.Text), "Red", False)
 				End If
 				NextActionFlag = False
 				Exit Sub
@@ -85,7 +84,7 @@ Partial Public Class Form1
 				ElseIf Language = "English" Then
 					MyMsgBox("The unified file (" & LabelZIPFileFilename.Text & ") already exists. Do you want to replace it?", "Question", "YesNo", "")
 				Else
-					MyMsgBox(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick5"), "<6666>", LabelZIPFileFilename.Text, 1, -1, CompareMethod.Binary), "Question", "YesNo", "")
+					MyMsgBox(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick5"), "<6666>", LabelZIPFileFilename.Text), "Question", "YesNo", "")
 				End If
 				' The answer is read from MsgBoxReply after MyMsgBox returns; only Yes goes on to
 				' build the ZIP, and any other reply clears NextActionFlag.
@@ -98,7 +97,7 @@ Partial Public Class Form1
 					ElseIf Language = "English" Then
 						AppendToConsole("You have aborted the process because the unified file (" & LabelZIPFileFilename.Text & ") already exists.", "Red", False)
 					Else
-						AppendToConsole(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick6"), "<6666>", LabelZIPFileFilename.Text, 1, -1, CompareMethod.Binary), "Red", False)
+						AppendToConsole(Replace(GetCustomLanguageValue("ButtonAddROMInZIPFileClick6"), "<6666>", LabelZIPFileFilename.Text), "Red", False)
 					End If
 				End If
 			Else
@@ -139,7 +138,7 @@ Partial Public Class Form1
 			ElseIf Language = "English" Then
 				AppendToConsole("Open CMD at folder " & Command & ".", "White", False)
 			Else
-				AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick1"), "<5555>", Command, 1, -1, CompareMethod.Binary), "White", False)
+				AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick1"), "<5555>", Command), "White", False)
 			End If
 		ElseIf System.IO.File.Exists(Command) Then
 			ExtensionStr = LCase(System.IO.Path.GetExtension(Command))
@@ -148,18 +147,17 @@ Partial Public Class Form1
 				Try
 					' FileName is only the batch file's name, so it is found through
 					' WorkingDirectory, which is set to the batch file's own folder.
-					Dim startInfo2 = New ProcessStartInfo() With {
+					Process.Start(New ProcessStartInfo() With {
 						.WorkingDirectory = ExtractPath(Command),
 						.FileName = System.IO.Path.GetFileName(Command),
 						.WindowStyle = ProcessWindowStyle.Hidden
-					}
-					Process.Start(startInfo2)
+					})
 					If Language = "Greek" Then
 						AppendToConsole("Εκτέλεση της εντολής " & Command & ".", "White", False)
 					ElseIf Language = "English" Then
 						AppendToConsole("Executing command " & Command & ".", "White", False)
 					Else
-						AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick2"), "<5555>", Command, 1, -1, CompareMethod.Binary), "White", False)
+						AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick2"), "<5555>", Command), "White", False)
 					End If
 				Catch ex As Exception
 					' The failure is reported as a missing folder when the batch file's folder is
@@ -170,7 +168,7 @@ Partial Public Class Form1
 						ElseIf Language = "English" Then
 							AppendToConsole("Path " & ExtractPath(Command) & " does not exist." & vbNewLine & "The command cannot be run, you have to check it.", "Red", False)
 						Else
-							AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick3"), "<8888>", ExtractPath(Command), 1, -1, CompareMethod.Binary), "Red", False)
+							AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick3"), "<8888>", ExtractPath(Command)), "Red", False)
 						End If
 					Else
 						If Language = "Greek" Then
@@ -189,7 +187,7 @@ Partial Public Class Form1
 				ElseIf Language = "English" Then
 					AppendToConsole("Executing program " & Command & ".", "White", False)
 				Else
-					AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick5"), "<9999>", Command, 1, -1, CompareMethod.Binary), "White", False)
+					AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick5"), "<9999>", Command), "White", False)
 				End If
 			Else
 				' Other extensions open with their associated program, and no console message is
@@ -203,20 +201,19 @@ Partial Public Class Form1
 				' current one.
 				Dim CommandFolder As String = If(Directory.Exists(ExtractPath(Command)), ExtractPath(Command), PreviousFolder)
 				Directory.SetCurrentDirectory(CommandFolder)
-				Dim startInfo1 = New ProcessStartInfo() With {
+				Process.Start(New ProcessStartInfo() With {
 					.WorkingDirectory = CommandFolder,
 					.FileName = "cmd",
-					.Arguments = """" & "/c " & Command & """",
+					.Arguments = """/c " & Command & """",
 					.WindowStyle = ProcessWindowStyle.Hidden
-				}
-				Process.Start(startInfo1)
+				})
 				Directory.SetCurrentDirectory(PreviousFolder)
 				If Language = "Greek" Then
 					AppendToConsole("Εκτέλεση της εντολής " & Command & ".", "White", False)
 				ElseIf Language = "English" Then
 					AppendToConsole("Executing command " & Command & ".", "White", False)
 				Else
-					AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick2"), "<5555>", Command, 1, -1, CompareMethod.Binary), "White", False)
+					AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick2"), "<5555>", Command), "White", False)
 				End If
 			Catch ex As Exception
 				' An empty folder from ExtractPath is not reported as a missing path; the generic
@@ -227,7 +224,7 @@ Partial Public Class Form1
 					ElseIf Language = "English" Then
 						AppendToConsole("Path " & ExtractPath(Command) & " does not exist." & vbNewLine & "The command cannot be run, you have to check it.", "Red", False)
 					Else
-						AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick3"), "<8888>", ExtractPath(Command), 1, -1, CompareMethod.Binary), "Red", False)
+						AppendToConsole(Replace(GetCustomLanguageValue("ButtonRunExternalCommandClick3"), "<8888>", ExtractPath(Command)), "Red", False)
 					End If
 				Else
 					If Language = "Greek" Then
@@ -303,7 +300,7 @@ Partial Public Class Form1
 			ElseIf Language = "English" Then
 				AppendToConsole("The settings file (" & SettingsFileFilename & ") does not exist.", "Red", False)
 			Else
-				AppendToConsole(Replace(GetCustomLanguageValue("LoadSettings2"), "<6666>", SettingsFileFilename, 1, -1, CompareMethod.Binary), "Red", False)
+				AppendToConsole(Replace(GetCustomLanguageValue("LoadSettings2"), "<6666>", SettingsFileFilename), "Red", False)
 			End If
 		End If
 	End Sub
@@ -331,8 +328,8 @@ Partial Public Class Form1
 			Dim ManualFilenameGR As String = "Tile mixer Greek manual.pdf"
 			' The other manual names come from swapping "Greek" in the Greek file name. For
 			' example, CustomLanguage "French" gives "Tile mixer French manual.pdf".
-			Dim ManualFilenameEN As String = Replace(ManualFilenameGR, "Greek", "English", 1, -1, CompareMethod.Binary)
-			Dim ManualFilenameLT As String = Replace(ManualFilenameGR, "Greek", CustomLanguage, 1, -1, CompareMethod.Binary)
+			Dim ManualFilenameEN As String = Replace(ManualFilenameGR, "Greek", "English")
+			Dim ManualFilenameLT As String = Replace(ManualFilenameGR, "Greek", CustomLanguage)
 			Dim HelpFileSelected As String = ""
 
 			Dim ManualFileGR As Boolean = System.IO.File.Exists(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\" & ManualFilenameGR)
@@ -368,12 +365,12 @@ Partial Public Class Form1
 					HelpFileSelected = CustomLanguage
 				ElseIf ManualFileEN = True Then
 					HelpFileSelected = "English"
-					AppendToConsole(Replace(Replace(Replace(Replace(GetCustomLanguageValue("NoHelpFiles1"), "<0000>", CustomLanguage, 1, -1, CompareMethod.Binary), "<1111>", ManualFilenameLT, 1, -1, CompareMethod.Binary), "<2222>", ManualFilenameEN, 1, -1, CompareMethod.Binary), "<3333>", ManualFilenameGR, 1, -1, CompareMethod.Binary), "Red", False)
+					AppendToConsole(Replace(Replace(Replace(Replace(GetCustomLanguageValue("NoHelpFiles1"), "<0000>", CustomLanguage), "<1111>", ManualFilenameLT), "<2222>", ManualFilenameEN), "<3333>", ManualFilenameGR), "Red", False)
 				ElseIf ManualFileGR = True Then
 					HelpFileSelected = "Greek"
-					AppendToConsole(Replace(Replace(Replace(Replace(GetCustomLanguageValue("NoHelpFiles2"), "<0000>", CustomLanguage, 1, -1, CompareMethod.Binary), "<1111>", ManualFilenameLT, 1, -1, CompareMethod.Binary), "<2222>", ManualFilenameEN, 1, -1, CompareMethod.Binary), "<3333>", ManualFilenameGR, 1, -1, CompareMethod.Binary), "Red", False)
+					AppendToConsole(Replace(Replace(Replace(Replace(GetCustomLanguageValue("NoHelpFiles2"), "<0000>", CustomLanguage), "<1111>", ManualFilenameLT), "<2222>", ManualFilenameEN), "<3333>", ManualFilenameGR), "Red", False)
 				Else
-					AppendToConsole(Replace(Replace(Replace(Replace(GetCustomLanguageValue("NoHelpFiles3"), "<0000>", CustomLanguage, 1, -1, CompareMethod.Binary), "<1111>", ManualFilenameLT, 1, -1, CompareMethod.Binary), "<2222>", ManualFilenameEN, 1, -1, CompareMethod.Binary), "<3333>", ManualFilenameGR, 1, -1, CompareMethod.Binary), "Red", False)
+					AppendToConsole(Replace(Replace(Replace(Replace(GetCustomLanguageValue("NoHelpFiles3"), "<0000>", CustomLanguage), "<1111>", ManualFilenameLT), "<2222>", ManualFilenameEN), "<3333>", ManualFilenameGR), "Red", False)
 				End If
 			End If
 			If HelpFileSelected <> "" Then
