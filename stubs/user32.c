@@ -1,4 +1,5 @@
-/* Stand-in for the Windows user32.dll that Tile mixer calls (Form1.vb, Form1.2.vb, Form1.19.vb).
+/* Stand-in for the Windows user32.dll that Tile mixer calls (Form1.vb, Form1.Startup.vb,
+   Form1.BackgroundWorker.vb).
    Built into libuser32.so beside the program, where Mono finds it for "user32" and "user32.dll".
    GetSystemMetrics answers a window border thickness for SM_CXFRAME (32) and 0 otherwise;
    GetSystemMenu and EnableMenuItem change nothing. */

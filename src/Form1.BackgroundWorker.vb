@@ -478,7 +478,7 @@ Partial Public Class Form1
                         Else
                             AppendToConsole(GetCustomLanguageValue("ZIP2"), "White", False)
                         End If
-                        RefreshlZIPFileSize()
+                        RefreshZIPFileSize()
                 End Select
 
                 ' Buttons come back here once the action has reported completion, or in

@@ -242,7 +242,7 @@ Partial Public Class Form1
         DisabledButtonsInForm()
     End Sub
 
-    Private Sub RefreshlZIPFileSize()
+    Private Sub RefreshZIPFileSize()
         If LabelZIPFileFilename.Text <> "" Then
             Try
                 LabelZIPFileSizeBytes.Text = My.Computer.FileSystem.GetFileInfo(LabelZIPFilePath.Text & LabelZIPFileFilename.Text).Length
@@ -257,7 +257,7 @@ Partial Public Class Form1
     Private Sub RefreshFileSizes()
         RefreshFilesInDataGridViewROMsListFileSizes()
         RefreshUnifiedROMFileSize()
-        RefreshlZIPFileSize()
+        RefreshZIPFileSize()
     End Sub
 
     Private Sub ButtonROMsListBackColor_Click(sender As Object, e As EventArgs) Handles ButtonROMsListBackColor.Click

@@ -93,7 +93,7 @@ Partial Public Class Form1
                                         ' the languages subfolder, then the images subfolder, then
                                         ' the "Icon" value from the custom language.
                                         RadioButtonCustomLanguage.Image = Image.FromFile(System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\" & LanguagesSubdirectory & "\" & ImagesSubdirectory & "\" & GetCustomLanguageValue("Icon"))
-                                        MenuCustomLanguage.Image = MakeImageSquareWithtransparency(RadioButtonCustomLanguage.Image)
+                                        MenuCustomLanguage.Image = MakeImageSquareWithTransparency(RadioButtonCustomLanguage.Image)
                                     Catch ex As Exception
 
                                     End Try

@@ -5,8 +5,6 @@ Imports System.IO.Path
 Imports System.IO.Directory
 Imports System.IO.Compression
 Imports System.Security.Cryptography
-Imports MyDialogBox2
-Imports SevenSharpLibrary
 
 Partial Public Class Form1
     Inherits Form
@@ -34,13 +32,13 @@ Partial Public Class Form1
             ROMsListToString()
             ' Snapshot of the current values, compared after a successful load so that an undo
             ' action is added only for a field whose value really changed.
-            Dim StringTemp1 As String = LabelUnifiedROMFilename.Text
-            Dim StringTemp2 As String = LabelUnifiedROMSizeBytes.Text
-            Dim StringTemp3 As String = LabelUnifiedROMPath.Text
-            Dim StringTemp4 As String = LabelZIPFileFilename.Text
-            Dim StringTemp5 As String = LabelZIPFileSizeBytes.Text
-            Dim StringTemp6 As String = LabelZIPFilePath.Text
-            Dim StringTemp7 As String = TextBoxExternalCommand.Text
+            Dim OldUnifiedROMFilename As String = LabelUnifiedROMFilename.Text
+            Dim OldUnifiedROMSizeBytes As String = LabelUnifiedROMSizeBytes.Text
+            Dim OldUnifiedROMPath As String = LabelUnifiedROMPath.Text
+            Dim OldZIPFileFilename As String = LabelZIPFileFilename.Text
+            Dim OldZIPFileSizeBytes As String = LabelZIPFileSizeBytes.Text
+            Dim OldZIPFilePath As String = LabelZIPFilePath.Text
+            Dim OldExternalCommand As String = TextBoxExternalCommand.Text
 
             Dim objReader As New StreamReader(Path)
             Try
@@ -245,13 +243,13 @@ Partial Public Class Form1
                 If ROMsListNewActionFlag = False Then ROMsListNewAction()
                 ' Comparing against the snapshot means reloading a file with identical values adds
                 ' no undo step.
-                If StringTemp1 <> LabelUnifiedROMFilename.Text Or StringTemp2 <> LabelUnifiedROMSizeBytes.Text Or StringTemp3 <> LabelUnifiedROMPath.Text Then
+                If OldUnifiedROMFilename <> LabelUnifiedROMFilename.Text Or OldUnifiedROMSizeBytes <> LabelUnifiedROMSizeBytes.Text Or OldUnifiedROMPath <> LabelUnifiedROMPath.Text Then
                     UnifiedROMNewAction()
                 End If
-                If StringTemp4 <> LabelZIPFileFilename.Text Or StringTemp5 <> LabelZIPFileSizeBytes.Text Or StringTemp6 <> LabelZIPFilePath.Text Then
+                If OldZIPFileFilename <> LabelZIPFileFilename.Text Or OldZIPFileSizeBytes <> LabelZIPFileSizeBytes.Text Or OldZIPFilePath <> LabelZIPFilePath.Text Then
                     ZIPFileNewAction()
                 End If
-                If StringTemp7 <> TextBoxExternalCommand.Text Then
+                If OldExternalCommand <> TextBoxExternalCommand.Text Then
                     ExternalCommandNewAction()
                 End If
                 EnableDisableROMsListUndoRedoButtons()

@@ -588,7 +588,7 @@ Partial Public Class Form1
                 ' "Icon" names a file inside the images folder under the languages folder. If it
                 ' is missing or unreadable, the icon is simply left out.
                 RadioButtonCustomLanguage.Image = Image.FromFile((IO.Path.GetDirectoryName(Application.ExecutablePath)) + "\" + LanguagesSubdirectory + "\" + ImagesSubdirectory + "\" + GetCustomLanguageValue("Icon"))
-                MenuCustomLanguage.Image = MakeImageSquareWithtransparency(RadioButtonCustomLanguage.Image)
+                MenuCustomLanguage.Image = MakeImageSquareWithTransparency(RadioButtonCustomLanguage.Image)
             Catch ex As Exception
 
             End Try
@@ -627,7 +627,7 @@ Partial Public Class Form1
     ''' becomes 32x32 with the image drawn at (0, 4); for 33x24, 4.5 is floored to 4. A square image
     ''' is returned as the same instance.
     ''' </summary>
-    Private Function MakeImageSquareWithtransparency(ByVal InitialImage As Image) As Image
+    Private Function MakeImageSquareWithTransparency(ByVal InitialImage As Image) As Image
         Dim height As Integer
         Dim width As Integer
         width = InitialImage.Width
