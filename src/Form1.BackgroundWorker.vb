@@ -86,11 +86,11 @@ Partial Public Class Form1
             DisabledButtonSeparateROMFilesGreek = "Το κουμπί είναι απενεργοποιημένο επειδή υπάρχει μόνο ένα αρχείο στη λίστα αρχείων ROM."
             DisabledButtonSeparateROMFilesCustomLanguage = GetCustomLanguageValue("DisabledButtonSeparateROMFiles4")
         Else
-            Dim LSB As Integer = LabelUnifiedROMSizeBytes.Text
+            Dim UnifiedROMSize As Integer = LabelUnifiedROMSizeBytes.Text
             ' / is floating-point division, so comparing the quotient with its floor tests
             ' divisibility. 10 bytes over 3 files gives 3.33 against 3 and disables the button. 12
             ' over 3 gives 4 against 4 and passes.
-            If LSB / RowsCount <> Math.Floor(LSB / RowsCount) Then
+            If UnifiedROMSize / RowsCount <> Math.Floor(UnifiedROMSize / RowsCount) Then
                 DisabledButtonSeparateROMFilesEnglish = "The button is disabled because the unified ROM file cannot be separated into " & RowsCount & " files of the same size."
                 DisabledButtonSeparateROMFilesGreek = "Το κουμπί είναι απενεργοποιημένο επειδή το μέγεθος του ενοποιημένου αρχείου ROM δεν μπορεί να χωριστεί σε " & RowsCount & " αρχεία ίσου μεγέθους."
                 ' The custom text carries the placeholder <7777>, which is replaced with the file
@@ -331,26 +331,26 @@ Partial Public Class Form1
 
                 If IsDataGridViewROMsListEmpty() = False Then
                     If RowsCount > 1 Then
-                        Dim LSB As Integer = LabelUnifiedROMSizeBytes.Text
+                        Dim UnifiedROMSize As Integer = LabelUnifiedROMSizeBytes.Text
                         ' The worker repeats the button's checks, so nothing is written unless the
                         ' size divides evenly among the rows.
-                        If LSB / RowsCount = Math.Floor(LSB / RowsCount) Then
+                        If UnifiedROMSize / RowsCount = Math.Floor(UnifiedROMSize / RowsCount) Then
 
                             ' One buffer holds one chip and is reused for every chip. Each pass
                             ' rewrites all of its indexes before the write, so no bytes carry over
                             ' from the previous chip.
-                            Dim UnifiedROM(LSB / RowsCount - 1) As Byte
-                            Dim ProducedROMFile(LSB - 1) As Byte
+                            Dim UnifiedROM(UnifiedROMSize / RowsCount - 1) As Byte
+                            Dim ProducedROMFile(UnifiedROMSize - 1) As Byte
 
                             ProducedROMFile = My.Computer.FileSystem.ReadAllBytes(LabelUnifiedROMPath.Text & LabelUnifiedROMFilename.Text)
 
                             For i = 0 To RowsCount - 1
-                                For j = 0 To LSB / RowsCount - 1
+                                For j = 0 To UnifiedROMSize / RowsCount - 1
                                     ' This reverses the join: chip i takes every N-th byte
                                     ' starting at offset i. With 2 chips over 8 bytes, chip 1
                                     ' reads offsets 1, 3, 5, 7.
                                     UnifiedROM(j) = ProducedROMFile(RowsCount * j + i)
-                                    k = Math.Floor(((i + 1) * (j + 1)) / (LSB / 100))
+                                    k = Math.Floor(((i + 1) * (j + 1)) / (UnifiedROMSize / 100))
                                     If k > Percent And k < 100 Then
                                         BackgroundWorker1.ReportProgress(0, k)
                                         Percent = k
@@ -369,44 +369,39 @@ Partial Public Class Form1
 
                 Dim ZIPFilePathFilename As String = LabelZIPFilePath.Text & LabelZIPFileFilename.Text
 
-                Try
-                    If IO.File.Exists(ZIPFilePathFilename) = False Then
-                        Using archive As ZipArchive = ZipFile.Open(ZIPFilePathFilename, ZipArchiveMode.Create)
-                            For i = 0 To RowsCount - 1
-                                archive.CreateEntryFromFile(DataGridViewROMsList.Rows(i).Cells(2).Value & DataGridViewROMsList.Rows(i).Cells(0).Value, DataGridViewROMsList.Rows(i).Cells(0).Value)
-                            Next
-                        End Using
-                    Else
+                If IO.File.Exists(ZIPFilePathFilename) = False Then
+                    Using archive As ZipArchive = ZipFile.Open(ZIPFilePathFilename, ZipArchiveMode.Create)
                         For i = 0 To RowsCount - 1
-                            ' The archive is reopened in Update mode for each file. A new archive
-                            ' instead goes through Create mode with a single open.
-                            Using archive As ZipArchive = ZipFile.Open(ZIPFilePathFilename, ZipArchiveMode.Update)
-                                For Each item As ZipArchiveEntry In archive.Entries
-                                    ' CreateEntryFromFile adds a second entry with the same name
-                                    ' rather than replacing the first, so a matching entry is
-                                    ' deleted first. Leaving the loop right after Delete avoids
-                                    ' enumerating Entries after it has changed.
-                                    If item.FullName = DataGridViewROMsList.Rows(i).Cells(0).Value Then
-                                        item.Delete()
-                                        Exit For
-                                    End If
-                                Next
-                                archive.CreateEntryFromFile(DataGridViewROMsList.Rows(i).Cells(2).Value & DataGridViewROMsList.Rows(i).Cells(0).Value, DataGridViewROMsList.Rows(i).Cells(0).Value)
-                            End Using
-                            ' Progress here counts whole files. With 3 files it reports 33, then
-                            ' 66; 100 is held back for the finished report.
-                            j = Math.Floor((i + 1) / RowsCount * 100)
-                            If j > Percent And j < 100 Then
-                                BackgroundWorker1.ReportProgress(0, j)
-                                Percent = j
-                            End If
+                            archive.CreateEntryFromFile(DataGridViewROMsList.Rows(i).Cells(2).Value & DataGridViewROMsList.Rows(i).Cells(0).Value, DataGridViewROMsList.Rows(i).Cells(0).Value)
                         Next
-                    End If
-                    BackgroundWorker1.ReportProgress(0, 100)
-                Catch ex As Exception
-                    ' A missing file or a locked archive is handed on to RunWorkerCompleted.
-                    Throw
-                End Try
+                    End Using
+                Else
+                    For i = 0 To RowsCount - 1
+                        ' The archive is reopened in Update mode for each file. A new archive
+                        ' instead goes through Create mode with a single open.
+                        Using archive As ZipArchive = ZipFile.Open(ZIPFilePathFilename, ZipArchiveMode.Update)
+                            For Each item As ZipArchiveEntry In archive.Entries
+                                ' CreateEntryFromFile adds a second entry with the same name
+                                ' rather than replacing the first, so a matching entry is
+                                ' deleted first. Leaving the loop right after Delete avoids
+                                ' enumerating Entries after it has changed.
+                                If item.FullName = DataGridViewROMsList.Rows(i).Cells(0).Value Then
+                                    item.Delete()
+                                    Exit For
+                                End If
+                            Next
+                            archive.CreateEntryFromFile(DataGridViewROMsList.Rows(i).Cells(2).Value & DataGridViewROMsList.Rows(i).Cells(0).Value, DataGridViewROMsList.Rows(i).Cells(0).Value)
+                        End Using
+                        ' Progress here counts whole files. With 3 files it reports 33, then
+                        ' 66; 100 is held back for the finished report.
+                        j = Math.Floor((i + 1) / RowsCount * 100)
+                        If j > Percent And j < 100 Then
+                            BackgroundWorker1.ReportProgress(0, j)
+                            Percent = j
+                        End If
+                    Next
+                End If
+                BackgroundWorker1.ReportProgress(0, 100)
 
         End Select
 

@@ -139,9 +139,9 @@ Partial Public Class Form1
 
     Private Sub LabelUnifiedROM_Click(sender As Object, e As EventArgs) Handles LabelUnifiedROM.Click
         If PictureBoxUnifiedROMMinus.Visible Then
-            PictureBoxUnifiedROMsMinus_Click(Nothing, Nothing)
+            PictureBoxUnifiedROMMinus_Click(Nothing, Nothing)
         Else
-            PictureBoxUnifiedROMsPlus_Click(Nothing, Nothing)
+            PictureBoxUnifiedROMPlus_Click(Nothing, Nothing)
         End If
     End Sub
 

@@ -132,9 +132,9 @@ Partial Public Class Form1
                                 End If
                             Case "Collapse unified ROM section"
                                 If Not CBool(TempValue) Then
-                                    PictureBoxUnifiedROMsPlus_Click(Nothing, Nothing)
+                                    PictureBoxUnifiedROMPlus_Click(Nothing, Nothing)
                                 Else
-                                    PictureBoxUnifiedROMsMinus_Click(Nothing, Nothing)
+                                    PictureBoxUnifiedROMMinus_Click(Nothing, Nothing)
                                 End If
                             Case "Collapse ZIP file section"
                                 If Not CBool(TempValue) Then

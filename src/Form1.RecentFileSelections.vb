@@ -124,7 +124,7 @@ Partial Public Class Form1
         Me.ResumeLayout()
     End Sub
 
-    Private Sub PictureBoxUnifiedROMsMinus_Click(sender As Object, e As EventArgs) Handles PictureBoxUnifiedROMMinus.Click
+    Private Sub PictureBoxUnifiedROMMinus_Click(sender As Object, e As EventArgs) Handles PictureBoxUnifiedROMMinus.Click
         Me.SuspendLayout()
         PictureBoxUnifiedROMMinus.Visible = False
         PictureBoxUnifiedROMPlus.Visible = True
@@ -138,7 +138,7 @@ Partial Public Class Form1
         ResizeDataGridViewROMsList()
         Me.ResumeLayout()
     End Sub
-    Private Sub PictureBoxUnifiedROMsPlus_Click(sender As Object, e As EventArgs) Handles PictureBoxUnifiedROMPlus.Click
+    Private Sub PictureBoxUnifiedROMPlus_Click(sender As Object, e As EventArgs) Handles PictureBoxUnifiedROMPlus.Click
         Me.SuspendLayout()
         PictureBoxUnifiedROMMinus.Visible = True
         PictureBoxUnifiedROMPlus.Visible = False

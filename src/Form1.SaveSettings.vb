@@ -7,7 +7,7 @@ Partial Public Class Form1
         ' either argument.
         PictureBoxSettingsMinus_Click(Nothing, Nothing)
         PictureBoxROMFilesPlus_Click(Nothing, Nothing)
-        PictureBoxUnifiedROMsPlus_Click(Nothing, Nothing)
+        PictureBoxUnifiedROMPlus_Click(Nothing, Nothing)
         PictureBoxZIPFilePlus_Click(Nothing, Nothing)
         PictureBoxExternalCommandPlus_Click(Nothing, Nothing)
         MenuAlwaysOnTop.Checked = False

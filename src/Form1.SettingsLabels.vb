@@ -60,7 +60,7 @@ Partial Public Class Form1
                         ' The right column's spare pixels exceed what the left column lacks.
                         ' Moving right by all of them brings the longest right text exactly to its
                         ' 6-pixel margin and lets the left column fit.
-                        .Left += CInt(Math.Abs(LabelsExcess))
+                        .Left += Math.Abs(LabelsExcess)
                     End With
                     FixSettingsLabelsPosition()
                 Else
@@ -164,7 +164,6 @@ Partial Public Class Form1
         'To use it, we simply add the width in the second parameter of the sub procedure, otherwise it takes the control's own width.
 
         'First derive the font of the Status strip
-        Dim LabelNameReference As Object = ControlName
         Dim StatusStrip1Reference As Font = StatusStrip1.Font
 
         'Then declare a font type array and continue sequentially reducing the size until the condition is met
@@ -172,11 +171,11 @@ Partial Public Class Form1
 
         'Variable assignment
         If TextLength = 0 Then
-            TextLength = LabelNameReference.Width
+            TextLength = ControlName.Width
         End If
 
         'Set the font of the label to the original font
-        LabelNameReference.Font = StatusStrip1Reference
+        ControlName.Font = StatusStrip1Reference
 
         'Declare a loop to continue until reaching to a font size which can adjust properly the text inside the label's width
         Dim i As Integer
@@ -190,18 +189,18 @@ Partial Public Class Form1
                 MyFontsArray(i) = New Font(StatusStrip1Reference.Name, MyFontsArray(i - 1).Size - 1, StatusStrip1Reference.Style)
             End If
             'Check if the width of the string is greater than the width of the control
-            If Not (TextRenderer.MeasureText(CStr(LabelNameReference.Text), LabelNameReference.Font).Width > TextLength) Then
+            If Not (TextRenderer.MeasureText(CStr(ControlName.Text), ControlName.Font).Width > TextLength) Then
                 'If the text fits, exit the loop
                 Exit For
             End If
             ' The font is assigned after the check, so the last font in the array is applied
             ' without being measured. If even the second-smallest size does not fit, the label is
             ' left at the smallest size.
-            LabelNameReference.Font = MyFontsArray(i)
+            ControlName.Font = MyFontsArray(i)
         Next
         ' The fonts of this search that the control does not keep are released.
         For Each MyFont As Font In MyFontsArray
-            If MyFont IsNot Nothing AndAlso MyFont IsNot LabelNameReference.Font Then MyFont.Dispose()
+            If MyFont IsNot Nothing AndAlso MyFont IsNot ControlName.Font Then MyFont.Dispose()
         Next
     End Sub
     ''' <summary>

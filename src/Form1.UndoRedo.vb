@@ -257,11 +257,7 @@ Partial Public Class Form1
     ''' text.
     ''' </summary>
     Private Sub ExternalCommandNewAction()
-        Dim Action As Boolean = True
-        If ExternalCommandNewActionFlag Then
-            Action = False
-        End If
-        If Action Then
+        If Not ExternalCommandNewActionFlag Then
             If UndoExternalCommandIndex < UndoExternalCommand.Count - 1 Then
                 ReDim Preserve UndoExternalCommand(UndoExternalCommandIndex)
             End If
@@ -368,11 +364,7 @@ Partial Public Class Form1
     ''' rebuilding the grid.
     ''' </summary>
     Private Sub ROMsListNewAction()
-        Dim Action As Boolean = True
-        If ROMsListNewActionFlag Then
-            Action = False
-        End If
-        If Action Then
+        If Not ROMsListNewActionFlag Then
             If UndoROMsListIndex < UndoROMsList.Count - 1 Then
                 ReDim Preserve UndoROMsList(UndoROMsListIndex)
             End If
